@@ -103,6 +103,9 @@ Class BsFu
         MsgBox(vbCr & msg & vbCr & vbCr & vbTab & Sp.Fe(3) & vbTab & Err.Description & vbCr & vbTab &
                Sp.Fe(4) & vbTab & Err.Number.ToString & vbCr & vbTab & Err.LastDllError & vbCr & vbTab & Err.Source, vbCritical + vbSystemModal + vbMsgBoxSetForeground, Sp.Fe(0))
     End Sub
+    Public Shared Sub Fehler(ByVal Text As String, ByVal Titel As String)
+        MsgBox(Text, vbCritical + vbSystemModal + vbMsgBoxSetForeground, Titel)
+    End Sub
     Public Shared Sub HilfeDateiStart(ByRef htmName As String)
     End Sub
     Public Shared Function InternetOk() As Boolean

@@ -78,7 +78,7 @@ Partial Class BuS
     ''' <summary>
     ''' Bestückt die Verzeichnisliste mit Einträgen aus der Registry. Returned "False" bei keinen Verzeichnis Einträgen.
     ''' </summary>
-    Private Function SVL_ListeAK(ByVal vonRegEinlesn As Boolean) As Boolean
+    Private Function SVL_ListeAK(Optional ByVal vonRegEinlesn As Boolean = False) As Boolean
         Dim old_aktuall As Boolean = aktuall
         aktuall = False
         Dim i16 As Int16
@@ -562,4 +562,30 @@ Partial Class BuS
         TimerWerbung.Stop()
         Informationen.Show()
     End Sub
+
+    ''' <summary>
+    ''' Scrolls the folder list and the page list so that their selected rows are in view.
+    ''' </summary>
+    Public Sub ListenPosSichtbar()
+        For Each Liste As DataGridView In {SVL, SNL}
+            If Liste.SelectedRows.Count > 0 Then Liste.FirstDisplayedScrollingRowIndex = Liste.SelectedRows(0).Index
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Reads the update file (first line the newest version, the rest its description) and returns
+    ''' True when that version is newer; with Meldung the outcome is also shown in a message box.
+    ''' </summary>
+    Public Function PrüfenUpdate(ByVal Meldung As Boolean) As Boolean
+        Dim Inhalt As String = UpdateDateiLesen()
+        If Inhalt = "" Then
+            If Meldung Then MsgBox(Sp.Fe(10), MsgBoxStyle.Information, Sp.BuS(0))
+            Return False
+        End If
+        Dim Zeilen As String() = Inhalt.Split(New Char() {vbLf}, 2)
+        UpdateBeschreibung.DocumentText = If(Zeilen.Length > 1, Zeilen(1), "")
+        Reg.Schreiben("Update", "Datum", Date.Now.ToShortDateString & " - " & Date.Now.ToShortTimeString)
+        PrüfenUpdate = New Version(Zeilen(0).Trim) > My.Application.Info.Version
+        If Meldung Then MsgBox(If(PrüfenUpdate, Sp.BuS(16), Sp.BuS(17)), MsgBoxStyle.Information, Sp.BuS(0))
+    End Function
 End Class

@@ -23,7 +23,7 @@ Class CAD
             ' is left to Starten.
             Select Case ObjektSuchen() 'BKS Versuchen zu finden
                 Case -1   'Bs wurde im Registre nicht gefunden zu Wenig infomation
-                    MsgBox(BuS(15), MsgBoxStyle.Information, BuS(0))
+                    MsgBox(Sp.BuS(15), MsgBoxStyle.Information, Sp.BuS(0))
                     Return False
                 Case 0    'BKS war nicht verfügbar
                     MsgBox(Sp.CAD(6).Replace("****", Schlüssels(0).ToString()), MsgBoxStyle.SystemModal + MsgBoxStyle.Information + &H20000, Fe(2))
@@ -75,7 +75,7 @@ Class CAD
             Schlüssels = BcadSchlüsselNamen(BCadVersion).Split("|")
             ' The new instance is made visible only after the user closes the message box.
             BCadObj = CreateObject(Schlüssels(1)) 'Neue Instanz starten
-            MsgBox(Sp.CAD(7), MsgBoxStyle.Information + MsgBoxStyle.SystemModal + MsgBoxStyle.MsgBoxSetForeground, BuS(0))
+            MsgBox(Sp.CAD(7), MsgBoxStyle.Information + MsgBoxStyle.SystemModal + MsgBoxStyle.MsgBoxSetForeground, Sp.BuS(0))
             BCadObj.Visible = True
             Return True
         Catch ex As Exception
@@ -156,7 +156,7 @@ Class CAD
             FehlerMeldung("CADaddWBlock")
         End Try
     End Function
-    Public Shared Function addExtruded(ByRef regionObj, ByRef Höhe As Double, ByRef VerWinkel As Double) As Object
+    Public Shared Function addExtruded(ByRef regionObj As Object, ByRef Höhe As Double, ByRef VerWinkel As Double) As Object
         Try
             addExtruded = Nothing
             Dim Winkel = VerWinkel
@@ -305,7 +305,7 @@ Class CAD
 #End Region
 
 #Region "Paremeter set Get"
-    Public Shared Function ParameterSet(ByVal VariableNamen As String, ByVal Wert) As Boolean
+    Public Shared Function ParameterSet(ByVal VariableNamen As String, ByVal Wert As Object) As Boolean
         Dim Obj = Nothing
         Try
             Obj = BCadObj
@@ -412,7 +412,7 @@ Class CAD
 #End Region
 
 #Region "Xdaten"
-    Public Shared Function ASK_TeileNrSchreiben(ByVal Elemet, ByVal TeileNr As String, ByVal Maß As String, ByVal Länge As Double, ByVal Breite As Double, ByVal Höhe As Double) As Boolean
+    Public Shared Function ASK_TeileNrSchreiben(ByVal Elemet As Object, ByVal TeileNr As String, ByVal Maß As String, ByVal Länge As Double, ByVal Breite As Double, ByVal Höhe As Double) As Boolean
         Try
             Dim Zeiger As BricscadDb.AcadEntity = Elemet
             Dim XDataType(5) As Integer, Wert(5) As Object
@@ -479,7 +479,7 @@ Class CAD
                 "//  URL http://www.muster-software.example/" + vbCrLf + "//  Alle Rechte vorbehalten" + vbCrLf + vbCrLf
             ' The group name BuS_Manger must match the toolbar reference, the unload check and the
             ' menucmd call below.
-            InhaltMENU = "***MENUGROUP=BuS_Manger" + vbCrLf + vbCrLf + "***POP1" + vbCrLf + "[BuS Manager]" + vbCrLf + "ID_TE_START [" + BuS(0) + Funktion1 + BefehlEnde + "ID_TE_L1    [--]" + vbCrLf + _
+            InhaltMENU = "***MENUGROUP=BuS_Manger" + vbCrLf + vbCrLf + "***POP1" + vbCrLf + "[BuS Manager]" + vbCrLf + "ID_TE_START [" + Sp.BuS(0) + Funktion1 + BefehlEnde + "ID_TE_L1    [--]" + vbCrLf + _
                     "ID_TE_TBE   [" + Sp.CAD(9) + "]^C^C^P(command""_toolbar""""" + "BuS_Manger.TB1" + """""_show""" + BefehlEnde + _
                     "ID_ASK_L2   [--]" + vbCrLf + _
                     "ID_ASK_HP   [" + Sp.CAD(48) + "]^C^C^P(command""browser""""http://www.muster-software.example""" + BefehlEnde + _
@@ -487,8 +487,8 @@ Class CAD
                     "ID_ASK_HD1  [" + Sp.CAD(50) + "-32 Bit]^C^C^P(command""browser""""http://www.muster-software.example/Download/BusManger18_32.exe""" + BefehlEnde + _
                     "ID_ASK_HD2  [" + Sp.CAD(50) + "-64 Bit]^C^C^P(command""browser""""http://www.muster-software.example/Download/BusManger18_64.exe""" + BefehlEnde + vbCrLf
 
-            InhaltTBar = "***TOOLBARS" + vbCrLf + "**TB1" + vbCrLf + "ID_TE_TB    [_Toolbar(""" + BuS(0) + """, _Floating, _Show, 100, 100, 1)]" + vbCrLf + _
-                    "ID_TE_START " & Button1 + BuS(0) + Button2 + "ASK_BUS_START.bmp" & Button2 + "ASK_BUS_START_G.bmp" & ButtonEnd + BefehlEnde + "ID_TE_L1   [--]" + vbCrLf + _
+            InhaltTBar = "***TOOLBARS" + vbCrLf + "**TB1" + vbCrLf + "ID_TE_TB    [_Toolbar(""" + Sp.BuS(0) + """, _Floating, _Show, 100, 100, 1)]" + vbCrLf + _
+                    "ID_TE_START " & Button1 + Sp.BuS(0) + Button2 + "ASK_BUS_START.bmp" & Button2 + "ASK_BUS_START_G.bmp" & ButtonEnd + BefehlEnde + "ID_TE_L1   [--]" + vbCrLf + _
                     "ID_TE_HP   " & Button1 + Sp.CAD(48) + Button2 + "ASKPM_HP.bmp" & Button2 + "ASKPM_HP_G.bmp"")]^C^C^P(command""browser""""http://www.muster-software.example"")(princ) ^P" + vbCrLf + _
                     "ID_TE_HB   " & Button1 + Sp.CAD(49) + Button2 + "ASKPM_HB.bmp" & Button2 + "ASKPM_HP_G.bmp"")]^C^C^P(command""browser""""http://www.muster-software.example/Info/BuS/D/beschreibung.htm"")(princ) ^P" + vbCrLf + _
                     "ID_TE_HD1  " & Button1 + Sp.CAD(50) + Button2 + "ASKPM_HD.bmp" & Button2 + "ASKPM_HD_G.bmp"")]^C^C^P(command""browser""""http://www.muster-software.example/Download/BusManger18_32.exe"")(princ) ^P" + vbCrLf + _
@@ -520,9 +520,9 @@ Class CAD
             CommandSend("(command""_MENULOAD""""" + Userpfad + "mns"") ", True) 'Menu neu laden
             ' Inserts pop1 of the group into the menu bar.
             CommandSend("(menucmd""P1=+BuS_Manger.pop1"") ", False) 'Pop1 Anzeigen
-            MsgBox(Sp.CAD(44), MsgBoxStyle.Information + MsgBoxStyle.SystemModal + MsgBoxStyle.MsgBoxSetForeground, BuS(0))
+            MsgBox(Sp.CAD(44), MsgBoxStyle.Information + MsgBoxStyle.SystemModal + MsgBoxStyle.MsgBoxSetForeground, Sp.BuS(0))
         Catch ex As Exception
-            MsgBox(Sp.CAD(12), MsgBoxStyle.Information + MsgBoxStyle.SystemModal + MsgBoxStyle.MsgBoxSetForeground, BuS(0))
+            MsgBox(Sp.CAD(12), MsgBoxStyle.Information + MsgBoxStyle.SystemModal + MsgBoxStyle.MsgBoxSetForeground, Sp.BuS(0))
         End Try
     End Sub
 #End Region
