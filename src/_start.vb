@@ -102,7 +102,7 @@ Public Class _start
 
                     PB1.Visible = True
                     PB1.Value = 0
-                    SplitQuellDateienVorlOrdn = Ordner(i).TrimEnd("\").Split("\")
+                    SplitQuellDateienVorlOrdn = Ordner(i).TrimEnd("\").Split("\"c, "/"c)
                     PfadQuellOrdner = PfadQuellDatei
                     PfadQuellOrdnerTemp = PfadQuellOrdner
                     ' The Block path is joined without a separator, so it must end with "\". For
@@ -124,7 +124,7 @@ Public Class _start
                     For j = 0 To CShort(Datei.Length - 1) 'Dateien Kopieren
 
                         Anhalten(0.01)
-                        SplitQuelleinzeln = Datei(j).split("\")
+                        SplitQuelleinzeln = Datei(j).Split("\"c, "/"c)
 
                         ResultPrüfm = PfadQuellOrdner & "\" & SplitQuelleinzeln(SplitQuelleinzeln.Length - 1)
 
