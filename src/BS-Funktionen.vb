@@ -107,6 +107,9 @@ Class BsFu
         MsgBox(Text, vbCritical + vbSystemModal + vbMsgBoxSetForeground, Titel)
     End Sub
     Public Shared Sub HilfeDateiStart(ByRef htmName As String)
+        Hilfe.Show()
+        Hilfe.BringToFront()
+        Hilfe.WebBrowser.Navigate(Reg.Lesen("Pfad", "Hilfe") & htmName)
     End Sub
     Public Shared Function InternetOk() As Boolean
         If My.Computer.Network.IsAvailable Then
