@@ -29,7 +29,7 @@ Partial Friend Class BuS
         PB36.AllowDrop = True : PB37.AllowDrop = True : PB38.AllowDrop = True : PB39.AllowDrop = True : PB40.AllowDrop = True : PB41.AllowDrop = True : PB42.AllowDrop = True
         PB43.AllowDrop = True : PB44.AllowDrop = True : PB45.AllowDrop = True : PB46.AllowDrop = True : PB47.AllowDrop = True : PB48.AllowDrop = True : PB49.AllowDrop = True
         PB50.AllowDrop = True : PB51.AllowDrop = True : PB52.AllowDrop = True : PB53.AllowDrop = True : PB54.AllowDrop = True : PB55.AllowDrop = True : PB56.AllowDrop = True
-        PB57.AllowDrop = True : PB58.AllowDrop = True : PB59.AllowDrop = True : PB60.AllowDrop = True : PB61.AllowDrop = True : PB62.AllowDrop = True : PB63.AllowDrop = True
+        PB57.AllowDrop = True : PB58.AllowDrop = True : PB59.AllowDrop = True : PB60.AllowDrop = True : PB61.AllowDrop = True : PB62.AllowDrop = True : PB63.AllowDrop = True : PB64.AllowDrop = True
 
         'Die Sachen mit der Regestry werden angegangen
         tabOp.SelectedIndex = Reg.Lesen(Key, "OpWahl")
@@ -307,8 +307,6 @@ Partial Friend Class BuS
         PB43.MouseUp, PB44.MouseUp, PB45.MouseUp, PB46.MouseUp, PB47.MouseUp, PB48.MouseUp, PB49.MouseUp, PB50.MouseUp,
         PB51.MouseUp, PB52.MouseUp, PB53.MouseUp, PB54.MouseUp, PB55.MouseUp, PB56.MouseUp, PB57.MouseUp, PB58.MouseUp,
         PB59.MouseUp, PB60.MouseUp, PB61.MouseUp, PB62.MouseUp, PB63.MouseUp, PB64.MouseUp
-        ' DoDragDrop blocks until the drag ends, so the marking below runs afterwards.
-        If DiaSelectObj.Image IsNot Nothing Then sender.DoDragDrop(DiaSelectObj.Image, DragDropEffects.None)
         ' Marking only a different box avoids re-marking the box already selected.
         If DiaSelectObj.Name <> sender.Name Then DiaMarkieren(sender)
     End Sub

@@ -196,9 +196,9 @@ Partial Class BuS
 
     Private Sub mDIA_Zoom_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mDIA_Zoom.Click
         ZoomWmf.Show()
-        ' Image.FromFile throws if the tile has no .WMF file. The zoom window is already shown at
+        ' Loading the picture throws if the tile has no .WMF file. The zoom window is already shown at
         ' that point.
-        ZoomWmf.Bild.Image = Image.FromFile(DiaSelectObj.Tag & ".WMF")
+        ZoomWmf.Bild.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(DiaSelectObj.Tag & ".WMF")))
         ZoomWmf.Bild.BackColor = System.Drawing.Color.FromArgb(Reg.Lesen("Einstellungen", "HFB"))
     End Sub
 

@@ -475,16 +475,16 @@ Partial Friend Class BuS
                         p.Refresh()
                     ElseIf boWMF And boDWG Then
                         p.BackColor = BFarbe
-                        p.Image = Image.FromFile(ImgName + Img(0))
+                        p.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(ImgName + Img(0))))
                     ElseIf boWMF And boASK Then
                         p.BackColor = BFarbe
-                        p.Image = Image.FromFile(ImgName + Img(0))
+                        p.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(ImgName + Img(0))))
                     ElseIf Not boWMF Then
-                        p.Image = Image.FromFile(Reg.Lesen("Pfad", "App") & "ErrorWMF.wmf")
+                        p.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(Reg.Lesen("Pfad", "App") & "ErrorWMF.wmf")))
                     ElseIf Not boDWG Or Not boASK Then
-                        p.Image = Image.FromFile(Reg.Lesen("Pfad", "App") & "ErrorDWG.wmf")
+                        p.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(Reg.Lesen("Pfad", "App") & "ErrorDWG.wmf")))
                     Else
-                        p.Image = Image.FromFile(Reg.Lesen("Pfad", "App") & "Error.wmf")
+                        p.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(Reg.Lesen("Pfad", "App") & "Error.wmf")))
                     End If
                 End If
                 ' This counts every cell, so the numbering keeps step with the grid position.

@@ -471,7 +471,7 @@ Partial Class BuS
             Call TextLesen()
             Call TextMnuAnzeigen()
             If ZoomWmf.Visible Then
-                ZoomWmf.Bild.Image = Image.FromFile(Me.DiaSelectObj.Tag & ".WMF")
+                ZoomWmf.Bild.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(Me.DiaSelectObj.Tag & ".WMF")))
                 ZoomWmf.Bild.BackColor = Drawing.Color.FromArgb(Reg.Lesen("Einstellungen", "HFB"))
             End If
 

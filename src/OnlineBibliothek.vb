@@ -170,7 +170,7 @@ Public Class OnlineBibliothek
                 Using webClient As New System.Net.WebClient
                     webClient.DownloadFile(VU, NU)
 
-                    Bild.Image = Image.FromFile(NU)
+                    Bild.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(NU)))
                 End Using
             Else
                 MsgBox(Sp.Fe(10), MsgBoxStyle.Information, Text)
@@ -423,7 +423,7 @@ Public Class OnlineBibliothek
         ' The extension after the last dot is compared without regard to case. Each downloaded WMF
         ' is shown briefly.
         If "WMF" = nach.Substring(InStrRev(nach, ".")).ToUpper Then
-            Bild.Image = Image.FromFile(nach)
+            Bild.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(nach)))
             Bild.Refresh()
             BsFu.Anhalten(1)
         End If
