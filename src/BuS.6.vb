@@ -470,10 +470,6 @@ Partial Class BuS
             End If
             Call TextLesen()
             Call TextMnuAnzeigen()
-            If ZoomWmf.Visible Then
-                ZoomWmf.Bild.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(Me.DiaSelectObj.Tag & ".WMF")))
-                ZoomWmf.Bild.BackColor = Drawing.Color.FromArgb(Reg.Lesen("Einstellungen", "HFB"))
-            End If
 
             If BildObj.Image Is Nothing Then
                 Bool = {False, True}
@@ -486,6 +482,11 @@ Partial Class BuS
             mDIA_Zoom.Visible = Bool(0)
             mDIA_Löschen.Visible = Bool(0)
             mDIA_Erstellen.Visible = Bool(1)
+            ' Last, as a tile without a .WMF file throws here and the buttons above are already set.
+            If ZoomWmf.Visible Then
+                ZoomWmf.Bild.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(Me.DiaSelectObj.Tag & ".WMF")))
+                ZoomWmf.Bild.BackColor = Drawing.Color.FromArgb(Reg.Lesen("Einstellungen", "HFB"))
+            End If
         Catch ex As Exception
         End Try
     End Sub

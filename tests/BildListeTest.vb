@@ -162,12 +162,16 @@ Public Class BildListeTest
         Assert.Equal(2000, Z.Bild.Image.Width)
         Klick(B.PB2)
         Assert.Equal(2001, Z.Bild.Image.Width)
+        ' An empty cell has no picture to show, but its buttons follow all the same.
+        Klick(B.PB3)
+        Assert.True(B.mDIA_Erstellen.Visible And Not B.mDIA_Zoom.Visible)
         Z.Bounds = New Rectangle(200, 100, 500, 400)
         Auslösen(Z, "MouseWheel", New MouseEventArgs(MouseButtons.None, 0, 10, 10, 120))
         Assert.Equal(New Rectangle(160, 60, 580, 480), Z.Bounds)
         Auslösen(Z, "MouseWheel", New MouseEventArgs(MouseButtons.None, 0, 10, 10, -120))
         Assert.Equal(New Rectangle(200, 100, 500, 400), Z.Bounds)
         Z.Close()
+        Klick(B.PB1)
         B.mDIA_Zoom.PerformClick()
         Assert.Equal(New Rectangle(200, 100, 500, 400), Fenster.ZoomWmf.Bounds)
     End Sub
