@@ -165,14 +165,14 @@ Partial Friend Class BuS
             If z > 20 Then   'Nach 20 Aufrufen
                 If PrüfenUpdate(False) = True Then
                     ' The question is skipped only when the extended toolbar is on and the saved
-                    ' tab index is 5. A Yes turns the toolbar on and opens tab 3.
-                    If mnuTsErw.Checked = False Or Reg.Lesen(Key, "OpWahl") <> 5 Then
+                    ' tab is the update tab 6. A Yes turns the toolbar on and opens tab 6.
+                    If mnuTsErw.Checked = False Or Reg.Lesen(Key, "OpWahl") <> 6 Then
                         If MsgBox(Sp.BuS(12), MsgBoxStyle.Information Or MsgBoxStyle.YesNo, Sp.BuS(13)) = MsgBoxResult.Yes Then
                             Reg.Schreiben(Key, "TsErw", True)
                             mnuTsErw.Checked = True
                             mnuTsErwAk()
-                            Reg.Schreiben(Key, "OpWahl", 3)
-                            tabOp.SelectedIndex = 3
+                            Reg.Schreiben(Key, "OpWahl", 6)
+                            tabOp.SelectedIndex = 6
                             PrüfenUpdate(False)
                             BsFu.Anhalten(0.2)
                         End If

@@ -518,6 +518,91 @@ Partial Class BuS
         End Select
     End Sub
 
+    Private Sub mnuTsErw_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTsErw.Click
+        Reg.Schreiben(Key, "TsErw", mnuTsErw.Checked)
+        mnuTsErwAk()
+    End Sub
+
+    Private Sub mnuTsFix_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTsFix.Click
+        Reg.Schreiben(Key, "TsFix", mnuTsFix.Checked)
+        mnuTsFixAk()
+    End Sub
+
+    Private Sub mnuTsMax_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTsMax.Click
+        If WindowState = FormWindowState.Maximized Then
+            WindowState = FormWindowState.Normal
+        Else
+            WindowState = FormWindowState.Maximized
+        End If
+        mnuTsMaxAk()
+    End Sub
+
+    Private Sub mnuTsMin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTsMin.Click
+        WindowState = FormWindowState.Minimized
+    End Sub
+
+    Private Sub mnuTsAus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTsAus.Click
+        Close()
+    End Sub
+
+    Private Sub mnuTsHilf_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTsHilf.Click
+        BsFu.HilfeDateiStart("beschreibung.htm")
+    End Sub
+
+    Private Sub mnuTsOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTsOK.Click
+        DiaEinfügen(DiaSelectObj)
+    End Sub
+
+    Private Sub mnuTsOnlineBil_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTsOnlineBil.Click
+        OnlineBibliothek.ShowDialog()
+    End Sub
+
+    Private Sub mnuTsNeu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTsNeu.Click
+        If CAD.Start(True, False) Then CAD.DocNew("")
+    End Sub
+
+    Private Sub mnuTsBereinig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTsBereinig.Click
+        If CAD.Start(True, True) Then CAD.CommandSend("_-PURGE _All * _No ", False)
+    End Sub
+
+    Private Sub mnuTsAttListe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTsAttListe.Click
+        If CAD.Start(True, True) Then CAD.CommandSend("_ATTEXT ", False)
+    End Sub
+
+    Private Sub mnuTsOptionen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTsOptionen.Click
+        If mnuTsOptionen.Checked Then
+            For Each Seite As TabPage In tabOp.TabPages
+                Seite.Text = ""
+            Next
+        Else
+            SprachUpdate()
+        End If
+    End Sub
+
+    Private Sub mnuTsSVL_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTsSVL.SelectedIndexChanged
+        If aktuall = False Then Exit Sub
+        SVL.Rows(mnuTsSVL.SelectedIndex).Selected = True
+    End Sub
+
+    Private Sub mnuTsSNL_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTsSNL.SelectedIndexChanged
+        If aktuall = False Then Exit Sub
+        SNL.Rows(mnuTsSNL.SelectedIndex).Selected = True
+    End Sub
+
+    Private Sub STm_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles STm.MouseHover, mnuTsSVL.MouseHover, mnuTsSNL.MouseHover
+        Me.Activate()
+        sender.Focus()
+    End Sub
+
+    Private Sub UpdateDatenEinmalPrüfen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateDatenEinmalPrüfen.Click
+        PrüfenUpdate(True)
+    End Sub
+
+    Private Sub UpdatePrüfen_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdatePrüfen.CheckedChanged
+        If aktuall = False Then Exit Sub
+        Reg.Schreiben("Update", "Prüfen", UpdatePrüfen.Checked)
+    End Sub
+
     Private Sub DIA_tooltippAus()
         With SLD_InfoText
             TimerTooltipDia.Stop()

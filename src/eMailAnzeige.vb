@@ -121,7 +121,7 @@ Public Class eMailAnzeige
 
     End Sub
 
-    Private Sub eMailAnzeige_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs)
+    Private Sub eMailAnzeige_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles MyBase.KeyDown
 
         If e.KeyValue = Keys.Escape Then Me.Close()
 
