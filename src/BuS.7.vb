@@ -580,12 +580,18 @@ Partial Class BuS
     End Sub
 
     Private Sub mnuTsSVL_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTsSVL.SelectedIndexChanged
-        If aktuall = False Then Exit Sub
+        ' Clearing the list (SVL_Einlesen, SNL_Erstellen) raises this with no entry; as a click on the
+        ' grid does, the old selection is cleared first.
+        If aktuall = False Or mnuTsSVL.SelectedIndex < 0 Then Exit Sub
+        SVL.ClearSelection()
         SVL.Rows(mnuTsSVL.SelectedIndex).Selected = True
     End Sub
 
     Private Sub mnuTsSNL_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTsSNL.SelectedIndexChanged
-        If aktuall = False Then Exit Sub
+        ' Clearing the list (SVL_Einlesen, SNL_Erstellen) raises this with no entry; as a click on the
+        ' grid does, the old selection is cleared first.
+        If aktuall = False Or mnuTsSNL.SelectedIndex < 0 Then Exit Sub
+        SNL.ClearSelection()
         SNL.Rows(mnuTsSNL.SelectedIndex).Selected = True
     End Sub
 
