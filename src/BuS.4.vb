@@ -17,7 +17,8 @@ Partial Class BuS
         SeitennamenNach = CStr(SNL.Rows(e.RowIndex).Cells("SNL_SP1").Value)
         SNL.Rows(e.RowIndex).Cells("SNL_SP1").Style.BackColor = Color.White
         If SeitennamenVor <> SeitennamenNach Then  'Daten ungleich dann schreiben
-            If SeitennamenNach Is Nothing Then
+            If SeitennamenNach = "" Then
+                SeitennamenNach = SeitennamenVor
                 SNL.Rows(e.RowIndex).Cells("SNL_SP1").Value = SeitennamenVor
             Else
                 ' Page names become part of file names of the form DateiKennung & name & "_...".
@@ -136,7 +137,7 @@ Partial Class BuS
         aktuall = False
         SeitenNameAkt = SNL.SelectedCells(0).Value.ToString
         PfadGewählt = SVL.Rows(SVL.SelectedRows(0).Index).Cells("SVL_Pfad").Value.ToString
-        If MsgBox(Sp.Ln(16) & vbNewLine & vbNewLine & vbTab & "(" & SeitenNameAkt & ")", vbSystemModal + vbMsgBoxSetForeground + MsgBoxStyle.Question + MsgBoxStyle.YesNo, Sp.BuS(0)) = MsgBoxResult.No Then Exit Sub
+        If MsgBox(Sp.Ln(16) & vbNewLine & vbNewLine & vbTab & "(" & SeitenNameAkt & ")", vbSystemModal + vbMsgBoxSetForeground + MsgBoxStyle.Question + MsgBoxStyle.YesNo, Sp.BuS(0)) = MsgBoxResult.No Then aktuall = True : Exit Sub
         ' Deletes every file of this page, meaning any name starting with DateiKennung & page name
         ' & "_".
         Inh = IO.Directory.GetFiles(PfadGewählt, DateiKennung & SeitenNameAkt & "_*.*")

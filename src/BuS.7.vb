@@ -29,7 +29,7 @@ Partial Class BuS
 
             F_Liste = Nothing
             SP_Array = Nothing
-            F_Liste = SelectedPath.Split("\")
+            F_Liste = SelectedPath.Split("\"c, "/"c)
             ' aktuall is False only while the row is added; afterwards it is True whatever it was
             ' before.
             aktuall = False
