@@ -15,6 +15,7 @@ Partial Class BuS
             ' Stored paths end with "\", so the new path is compared with one added.
             If SelectedPath & "\" = SVL.Rows(i16).Cells("SVL_Pfad").Value.ToString Then
                 NeuEintrag = True
+                SVL.ClearSelection()
                 SVL.Rows(i16).Selected = True
                 ' If the grid cannot be refreshed, the project-number list is not rebuilt.
                 If SVL_ListeAK(False) = False Then Exit For
@@ -106,6 +107,7 @@ Partial Class BuS
 
                     Next
                     NewEnt = CShort(Reg.Lesen(Key, "VerzeichnisListeIndex"))
+                    SVL.ClearSelection()
                     ' A stored index past the end selects the last row instead.
                     If NewEnt < SVL.Rows.Count Then
                         SVL.Rows(NewEnt).Selected = True

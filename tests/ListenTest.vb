@@ -29,7 +29,8 @@ Public Class ListenTest
         Assert.Equal(2, B.SVL.Rows.Count)
         Dim Z = Zeile(B, "Zweiter")
         Assert.Equal(Pfad & "\", B.SVL.Rows(Z).Cells("SVL_Pfad").Value)
-        Wähle(B.SVL, Z)
+        ' Adding a folder already listed chooses its entry.
+        Assert.Equal({Z}, B.SVL.SelectedRows.Cast(Of DataGridViewRow).Select(Function(r) r.Index))
         Assert.Equal({"A", "B"}, B.SNL.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)))
         Assert.Equal("Zweiter", B.mnuTsSVL.Text)
         Dim Seite = CStr(B.SNL.SelectedRows(0).Cells(0).Value)
@@ -96,6 +97,7 @@ Public Class ListenTest
         Assert.True(B.SVL.Rows(Z).Selected)
         Assert.Equal("B", B.SVL.Rows(Z).Cells("SVL_SNgewählt").Value)
         Assert.Equal("B", B.SNL.SelectedRows(0).Cells(0).Value)
+        Assert.Equal({1, 1}, {B.SVL.SelectedRows.Count, B.SNL.SelectedRows.Count})
     End Sub
 
     <Fact>
@@ -144,6 +146,7 @@ Public Class ListenTest
         B.mSNL_Löschen.PerformClick()
         Assert.Empty(Directory.GetFiles(Pfad, "AskPbl_Y a b_*"))
         Assert.Equal(2, B.SNL.Rows.Count)
+        Assert.Equal({"Zweiter", CStr(B.SNL.SelectedRows(0).Cells(0).Value)}, {B.SVL.SelectedRows(0).Cells(0).Value, B.SVL.SelectedRows(0).Cells(2).Value})
     End Sub
 
     <Fact>
