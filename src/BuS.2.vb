@@ -159,10 +159,9 @@ Partial Friend Class BuS
         InfoEditTeileText.Focus()
         If Reg.Lesen("Update", "Prüfen") = True Then
             Dim z As Short = Reg.Lesen("Update", "Z")
-            ' The counter is stored after every start and the check runs only once it exceeds 20,
-            ' then resets to 0. Starting from 0, starts 1 to 21 raise it to 21, so the 22nd start
-            ' checks.
-            If z > 20 Then   'Nach 20 Aufrufen
+            ' The counter is stored after every start and the check runs once it reaches 20, then
+            ' resets to 0. Starting from 0, starts 1 to 20 raise it to 20, so the 21st start checks.
+            If z >= 20 Then   'Nach 20 Aufrufen
                 If PrüfenUpdate(False) = True Then
                     ' The question is skipped only when the extended toolbar is on and the saved
                     ' tab index is 5. A Yes turns the toolbar on and opens tab 3.

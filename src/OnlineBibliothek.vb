@@ -327,13 +327,13 @@ Public Class OnlineBibliothek
                                     Case 1  'VZ-STruktur
                                         Erfolgreich = Download(Kopieren, Datei)
                                     Case 2  'Immer mit Überschreiben
-                                        If IO.File.Exists(Datei) Then My.Computer.FileSystem.DeleteFile(Datei, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                                        If IO.File.Exists(Datei) Then My.Computer.FileSystem.DeleteFile(Datei, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin, FileIO.UICancelOption.ThrowException)
                                         Erfolgreich = Download(Kopieren, Datei)
                                     Case 3  ' NACHFRAGEN
                                         If IO.File.Exists(Datei) Then
                                             Select Case MsgBox(Sp.OB(27) & ControlChars.NewLine & ControlChars.NewLine & "(" & aDateien(c2).ToString & ")", MsgBoxStyle.OkCancel Or MsgBoxStyle.AbortRetryIgnore Or MsgBoxStyle.Question, Text)
                                                 Case MsgBoxResult.Yes
-                                                    My.Computer.FileSystem.DeleteFile(Datei, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+                                                    My.Computer.FileSystem.DeleteFile(Datei, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin, FileIO.UICancelOption.ThrowException)
                                                     Erfolgreich = Download(Kopieren, Datei)
                                                 Case MsgBoxResult.No
                                                     'übergehen
@@ -349,6 +349,8 @@ Public Class OnlineBibliothek
                                                     aktuall = True
                                                     Exit Sub
                                             End Select
+                                        Else
+                                            Erfolgreich = Download(Kopieren, Datei)
                                         End If
                                     Case 4  'Sicher nicht mit Überschreiben
                                         If Not IO.File.Exists(Datei) Then
