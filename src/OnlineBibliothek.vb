@@ -30,7 +30,7 @@ Public Class OnlineBibliothek
         W3.Text = Sp.OB(10)
         ToolTipInfo.SetToolTip(W3, VT & Sp.OB(11) & ControlChars.NewLine & VT & Sp.OB(12) & ControlChars.NewLine & VT & Sp.OB(13))
         W4.Text = Sp.OB(14)
-        ToolTipInfo.SetToolTip(W4, VT & Sp.OB(15) & ControlChars.NewLine & VT & Sp.OB(16) & ControlChars.NewLine & VT & Sp.OB(16) & ControlChars.NewLine & VT & Sp.OB(18))
+        ToolTipInfo.SetToolTip(W4, VT & Sp.OB(15) & ControlChars.NewLine & VT & Sp.OB(16) & ControlChars.NewLine & VT & Sp.OB(17) & ControlChars.NewLine & VT & Sp.OB(18))
 
         inAnzeige.Text = Sp.OB(19)
         ToolTipInfo.SetToolTip(inAnzeige, Sp.OB(20))
@@ -38,7 +38,7 @@ Public Class OnlineBibliothek
         mnuTsOK1.Text = Sp.OB(21)
         AW.Text = Sp.OB(22)
         AL.Text = Sp.OB(23)
-        ToolTipInfo.SetToolTip(L, Sp.OB(24) & ControlChars.NewLine & VT & Sp.OB(25) & ControlChars.NewLine & VT & Sp.OB(25))
+        ToolTipInfo.SetToolTip(L, Sp.OB(24) & ControlChars.NewLine & VT & Sp.OB(25) & ControlChars.NewLine & VT & Sp.OB(26))
 
         ' aktuall is still False during Load, so checking a button here does not write the value
         ' back. A value outside 1 to 4 leaves no button checked.

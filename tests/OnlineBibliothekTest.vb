@@ -50,6 +50,8 @@ Public Class OnlineBibliothekTest
                        OB.L.Nodes(0).Checked = True
                        Assert.All(OB.L.Nodes(0).Nodes.Cast(Of TreeNode), Sub(n) Assert.True(n.Checked))
                        Assert.False(OB.L.Nodes(1).Nodes(0).Checked)
+                       Assert.EndsWith(Sp.OB(17) & vbNewLine & " - " & Sp.OB(18), OB.ToolTipInfo.GetToolTip(OB.W4))
+                       Assert.EndsWith(Sp.OB(25) & vbNewLine & " - " & Sp.OB(26), OB.ToolTipInfo.GetToolTip(OB.L))
                        OB.W3.Checked = True
                        OB.inAnzeige.Checked = False
                    End Sub)
