@@ -27,7 +27,6 @@ Public Class OnlineBibliothekTest
     Public Sub Bibliothek_listet_Ordner_und_zeigt_Vorschau()
         Neu()
         Starten()
-        Meldungen.Clear()
         Bibliothek(Sub(OB)
                        Assert.Equal({"Normteile", "Schrauben M8"}, OB.L.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
                        Assert.Equal({"Normteile_00001", "Normteile_00002"}, OB.L.Nodes(0).Nodes.Cast(Of TreeNode).Select(Function(n) n.Text))
@@ -40,7 +39,6 @@ Public Class OnlineBibliothekTest
     Public Sub Bibliothek_Auswahl_und_Einstellungen()
         Neu()
         Starten()
-        Meldungen.Clear()
         Bibliothek(Sub(OB)
                        Dim Alle = Function() OB.L.Nodes.Cast(Of TreeNode).SelectMany(Function(n) {n}.Concat(n.Nodes.Cast(Of TreeNode))).Select(Function(n) n.Checked).ToList()
                        OB.AW.PerformClick()
@@ -158,7 +156,6 @@ Public Class OnlineBibliothekTest
     Public Sub Schließen_zeigt_geänderte_Neuigkeiten()
         Neu()
         Starten()
-        Meldungen.Clear()
         Dim Gezeigt = 0
         AddHandler Fenster.Informationen.Load, Sub() Gezeigt += 1
         Fenster.BuS.Close()
