@@ -1,6 +1,3 @@
-Imports System.Drawing
-Imports System.Reflection
-
 ''' <summary>
 ''' The picture grid (SLD, PB1..PB64, toolbar mDIA) on the standard page, filled with blocks before the
 ''' program starts.

@@ -1,5 +1,3 @@
-Imports BricscadApp
-
 ''' <summary>The CAD jobs (insert, create, open, measure, CAD tab) through the BricsCAD stand-in.</summary>
 Public Class CadTest
     Private Const Seite As String = "ASK-Eldabex-Registrierung\AskPbl_4 Drehen-3D-Länge-Festkörper_"

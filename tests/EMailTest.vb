@@ -1,5 +1,3 @@
-Imports System.Drawing
-
 ''' <summary>
 ''' Issue 7: the quote, registration and activation e-mails of the registration tab, sent to the
 ''' SMTP stand-in of stubs/start.sh, which writes each message it accepts to $BUS_MAIL_LOG.

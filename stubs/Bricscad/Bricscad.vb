@@ -1,7 +1,5 @@
 ' Stand-in for BricsCAD's automation types (host program, not available here): BricscadApp,
 ' the application, its documents and menu groups. It executes no LISP and draws nothing.
-Imports System.Collections.Generic
-Imports BricscadDb
 
 Namespace BricscadApp
     <System.Runtime.InteropServices.ProgId("BricscadApp.AcadApplication.18.0")>

@@ -1,6 +1,5 @@
 ' Stand-in for BricsCAD's automation types (host program, not available here): BricscadDb,
 ' the drawing-database objects. Entities are plain objects; nothing is drawn.
-Imports System.Collections.Generic
 
 Namespace BricscadDb
     Public Enum AcActiveSpace
