@@ -230,6 +230,7 @@ Partial Class BuS
                 Dim SNausSvl_25 As String = SVL.Rows(SVL.SelectedRows(0).Index).Cells("SVL_SNgewählt").Value.ToString
                 For i16 As Int16 = 0 To (SNL.Rows.Count - 1)
                     If SNL.Rows(i16).Cells("SNL_SP1").Value.ToString = SNausSvl_25 Then
+                        SNL.CurrentCell = SNL.Rows(i16).Cells("SNL_SP1")
                         SNL.Rows(i16).Selected = True
                         SNL.Rows(i16).Cells("SNL_SP1").Selected = True
                         SNL_EingabeLesen()

@@ -22,6 +22,11 @@ Module Hilfen
         For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
             F.Dispose()
         Next
+        ' Default instances made but never shown (a language change makes them) go as well.
+        For Each Feld In Fenster.GetType().GetFields().Where(Function(f) GetType(Form).IsAssignableFrom(f.FieldType))
+            CType(Feld.GetValue(Fenster), Form)?.Dispose()
+            Feld.SetValue(Fenster, Nothing)
+        Next
         Try
             Reg.alleLöschen()
         Catch

@@ -150,6 +150,31 @@ Public Class ListenTest
     End Sub
 
     <Fact>
+    Public Sub Löschen_und_Umbenennen_nehmen_die_gezeigte_Seite()
+        Neu()
+        Dim B = Starten()
+        Dim Standard = BlockPfad() & "ASK-Eldabex-Registrierung\"
+        B.mSNL_NeueSeite.PerformClick()
+        Antworte(DialogResult.No)
+        B.mSNL_Löschen.PerformClick()
+        Assert.EndsWith("(" & Sp.Ln(15) & "0)", Meldungen.Last())
+        B.mSNL_Umbenennen.PerformClick()
+        B.SNL.EditingControl.Text = "Neu"
+        B.SNL.EndEdit()
+        Assert.True(File.Exists(Standard & "AskPbl_Neu_.TXT"))
+        Assert.True(File.Exists(Standard & "AskPbl_4 Drehen-3D-Länge-Festkörper_.TXT"))
+        ' Another folder and back: the stored page is the one shown and the one deleted.
+        B.SVL_Hinzu(Ordner("Zweiter", "Muttern", "Schrauben"))
+        Wähle(B.SVL, Zeile(B, "Zweiter"))
+        Wähle(B.SNL, 1)
+        Wähle(B.SVL, Zeile(B, "ASK-Eldabex-Registrierung"))
+        Wähle(B.SVL, Zeile(B, "Zweiter"))
+        Antworte(DialogResult.No)
+        B.mSNL_Löschen.PerformClick()
+        Assert.EndsWith("(Schrauben)", Meldungen.Last())
+    End Sub
+
+    <Fact>
     Public Sub Seiteneinstellungen_gespeichert_gelesen_Gittergröße()
         Neu()
         Dim B = Starten()
