@@ -198,7 +198,7 @@ Class BsFu
                 Case 37
                     Edcode += sig
                 Case Else
-                    MsgBox("Fehler im URL Pfad")
+                    Edcode += "%" + Hex(sign)
             End Select
         Next
         Return Edcode

@@ -41,6 +41,7 @@ Partial Class BuS
 
                         sender.DoDragDrop(sender.Image, _
                                          (DragDropEffects.Move))
+                        DiaMoveObj = Nothing
 
                     End If
                 End If
@@ -101,10 +102,10 @@ Partial Class BuS
 
         '   nur beim Ziel auslösen
 
-        If sender.Image Is Nothing Then
+        If sender.Image Is Nothing And DiaMoveObj IsNot Nothing Then
         Else
-            ' Only an empty tile accepts a drop. PB_DragOver already refuses occupied tiles, and
-            ' this repeats the rule here.
+            ' Only an empty tile accepts a drop, and only from a tile of this grid. PB_DragOver
+            ' already refuses the others, and this repeats the rule here.
             Exit Sub
         End If
 
@@ -145,6 +146,7 @@ Partial Class BuS
 
         ' The dropped tile becomes the selected one.
         DiaMarkieren(sender)
+        DiaMoveObj = Nothing
 
 
     End Sub
@@ -153,8 +155,9 @@ Partial Class BuS
 
         '   nur beim Ziel auslösen
 
-        If sender.Image Is Nothing = False Then
-            ' Occupied tiles show the no-drop cursor; empty tiles allow a move.
+        If sender.Image Is Nothing = False Or DiaMoveObj Is Nothing Then
+            ' Occupied tiles, and drags that did not start on a tile, show the no-drop cursor;
+            ' empty tiles allow a move.
             e.Effect = DragDropEffects.None
         Else
             e.Effect = DragDropEffects.Move
@@ -481,7 +484,11 @@ Partial Class BuS
                        vbCrLf & vbCrLf & "Möchten Sie den Eintrag aus der Liste löschen?", _
                         vbSystemModal + vbMsgBoxSetForeground + vbExclamation + vbYesNo, Text) = vbYes Then
 
+                ' The removal selects another row; aktuall is off meanwhile, so this handler does
+                ' not run again for it before the list is saved.
+                aktuall = False
                 SVL.Rows.Remove(SVL.SelectedRows(0))
+                aktuall = True
                 SVL_EinträgeSichern()
 
                 If SVL_ListeAK() = False Then Exit Sub

@@ -34,10 +34,11 @@ Partial Class BuS
                 SeitennamenNach = SeitennamenNach.Replace("_", " ")
                 SNL.Rows(e.RowIndex).Cells("SNL_SP1").Value = SeitennamenNach
                 For DelDaten = 0 To SeitenInh.Length - 1
-                    ' Any file that already carries the new name between underscores counts as a
-                    ' duplicate. The edit is undone, and the flag and the grid are restored before
-                    ' leaving.
-                    If InStr(SeitenInh(DelDaten).ToString, "_" & SeitennamenNach & "_") <> 0 Then
+                    ' Any file that already carries the new name between underscores, in any
+                    ' letter case, counts as a duplicate, unless the page only changes the case of
+                    ' its own name. The edit is undone, and the flag and the grid are restored
+                    ' before leaving.
+                    If InStr(SeitenInh(DelDaten).ToString, "_" & SeitennamenNach & "_", CompareMethod.Text) <> 0 And SeitennamenNach.ToUpper <> SeitennamenVor.ToUpper Then
                         MsgBox(Sp.Ln(14), vbSystemModal + vbMsgBoxSetForeground + MsgBoxStyle.Information, Sp.BuS(0))
                         SNL.Rows(e.RowIndex).Cells("SNL_SP1").Value = SeitennamenVor
                         aktuall = True
@@ -49,9 +50,7 @@ Partial Class BuS
             End If
             SeitenAltUmbenennen = Reg.Lesen("Pfad", "Temp") & "temp.ASK"
             For DelDaten = 0 To SeitenInh.Length - 1
-                ' This match ignores case, while the duplicate check above uses a binary InStr
-                ' that does not. Names differing only in case pass that check but are matched
-                ' here.
+                ' This match ignores case, as the duplicate check above does.
                 If InStr(SeitenInh(DelDaten).ToString.ToUpper, "_" & SeitennamenVor.ToUpper & "_") <> 0 Then
                     SeitenTemp = CStr(SeitenInh(DelDaten))
                     ' Keeps the old suffix from the last underscore on. InStrRev is 1-based, so
@@ -83,7 +82,7 @@ Partial Class BuS
         Dim NummerSeite As Short
         aktuall = False
         ProjektPfad = SVL.Rows(SVL.SelectedRows(0).Index).Cells("SVL_Pfad").Value.ToString
-        If IO.Directory.Exists(ProjektPfad) = False Then Exit Sub
+        If IO.Directory.Exists(ProjektPfad) = False Then aktuall = True : Exit Sub
         SeitenInh = IO.Directory.GetFiles(ProjektPfad, "*.*") ' Inhalt aktuelles Verzeichnis
         For NummerSeite = 0 To SeitenInh.Length - 1
             SeitenNameNeu = SeitenInh(NummerSeite).ToString.Split("\"c)

@@ -327,17 +327,27 @@ Partial Friend Class BuS
                     Case "AcDb2dPolyline", "AcDbPolyline"
                         ' Open polylines are left untouched and the result stays Nothing.
                         If obj.Closed Then
-                            ' The segments are taken before the polyline is deleted. They are then
-                            ' used as the region boundary and deleted afterwards.
+                            ' The segments are used as the region boundary and deleted afterwards.
+                            ' The polyline is deleted only once the region exists.
                             Dim objExl As Object = obj.explode
-                            obj.delete()
                             ' The segments are copied into an AcadObject array for AddRegion.
                             Dim objArr(objExl.Length - 1) As BricscadDb.AcadObject
                             For i As Short = 0 To objExl.Length - 1
                                 objArr(i) = objExl(i)
                             Next
-                            ' Only the first region returned gets the layer and is passed back.
-                            Dim arrFlächen As Array = Definitionen.BCadObj.ActiveDocument.ModelSpace.AddRegion(objArr)
+                            ' Only the first region returned gets the layer and is passed back. If
+                            ' no region can be made, the segments go again and the polyline stays,
+                            ' as an open one does.
+                            Dim arrFlächen As Array
+                            Try
+                                arrFlächen = Definitionen.BCadObj.ActiveDocument.ModelSpace.AddRegion(objArr)
+                            Catch ex As Exception
+                                For i As Short = 0 To objExl.Length - 1
+                                    objArr(i).Delete()
+                                Next
+                                Throw
+                            End Try
+                            obj.delete()
                             arrFlächen(0).Layer = LayRegion
                             arrFlächen(0).Update()
                             Umwandeln2Din3D = arrFlächen(0)
@@ -461,6 +471,8 @@ Partial Friend Class BuS
 
                     ' The tag holds the base name without an extension.
                     p.Tag = ImgName
+                    ' The cell's previous picture is released before it gets the new one.
+                    If p.Image IsNot Nothing Then p.Image.Dispose()
                     boWMF = File.Exists(ImgName + Img(0))
                     boDWG = File.Exists(ImgName + Img(1))
                     boASK = File.Exists(ImgName + Img(2))

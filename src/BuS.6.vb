@@ -15,6 +15,7 @@ Partial Class BuS
         Dim Teilsperren As Boolean
         Dim Solid3D As Boolean
         Dim LG As Double
+        Dim Bef213 As Object = Nothing
         BildPos = CType(SNL.SelectedCells(0).RowIndex, Short)
         LG = Convert.ToDouble(Me.LG_Wert.Value)
         Teilsperren = Me.SP4.Checked
@@ -34,7 +35,7 @@ Partial Class BuS
                     Call CAD.BksSichernWsetzen()
                     ' The previous ATTREQ value is kept in Bef213 and written back after the
                     ' insertion steps.
-                    Dim Bef213 = CAD.ParameterGet("ATTREQ")
+                    Bef213 = CAD.ParameterGet("ATTREQ")
                     CAD.ParameterSet("ATTREQ", 0)
                     CAD.ParameterSet("INSUNITS", CInt(Reg.Lesen("CAD", "InsUnits")))
                     If Reg.Lesen("Einstellungen", "Layer0") Then Call CAD.Layer0Setzen()
@@ -98,15 +99,21 @@ Partial Class BuS
                                     If System.IO.File.Exists(dwgName) Then System.IO.File.Delete(dwgName)
                                 Else
                                     MsgBox(Sp.CAD(38), MsgBoxStyle.Critical + MsgBoxStyle.SystemModal + MsgBoxStyle.MsgBoxSetForeground, Sp.BuS(0))
+                                    CAD.ParameterSet("ATTREQ", Bef213)
+                                    Call CAD.BksSetzen()
+                                    Call CAD.StatusAnzeige("")
                                     Me.Visible = True
                                     AppActivate(Me.Text)
                                     Exit Sub
                                 End If
 
                             ' Exit Try leaves the outer Try, so no insertion step below runs for
-                            ' these versions.
+                            ' these versions; ATTREQ, the UCS and the status text are restored first.
                             Case Else
                                 MsgBox(Sp.Fe(6), MsgBoxStyle.Information + MsgBoxStyle.SystemModal + MsgBoxStyle.MsgBoxSetForeground, Sp.BuS(0))
+                                CAD.ParameterSet("ATTREQ", Bef213)
+                                Call CAD.BksSetzen()
+                                Call CAD.StatusAnzeige("")
                                 Me.Visible = True
                                 AppActivate(Me.Text)
                                 Exit Try
@@ -291,6 +298,7 @@ Partial Class BuS
                 Try
                     Call CAD.BksSetzen()
                     Call CAD.StatusAnzeige("")
+                    If Bef213 IsNot Nothing Then CAD.ParameterSet("ATTREQ", Bef213)
                 Catch ex1 As Exception
                 End Try
             End Try

@@ -59,8 +59,10 @@ Partial Class BuS
                     SVL.Rows(NewE).DefaultCellStyle.BackColor = Color.White
                 End Try
 
-                ' With False the grid is not reloaded; only visibility and the menu are updated
-                ' from the current rows.
+                ' The new row becomes the selected one. With False the grid is not reloaded;
+                ' only visibility and the menu are updated from the current rows.
+                SVL.ClearSelection()
+                SVL.Rows(NewE).Selected = True
                 If SVL_ListeAK(False) AndAlso SNL_ListeAK() Then
                     DIA_ListeAk()
                     SVL_Einlesen()
@@ -113,7 +115,7 @@ Partial Class BuS
                         SVL.Rows(NewEnt).Selected = True
                     Else
                         SVL.Rows(SVL.Rows.Count - 1).Selected = True
-                        Reg.Schreiben(Key, "VerzeichnisListeIndex", NewEnt)
+                        Reg.Schreiben(Key, "VerzeichnisListeIndex", SVL.Rows.Count - 1)
                     End If
                     If Reg.Lesen(Key, "SVL_Sort") = "Descending" Then
                         SVL.Sort(SVL.Columns(0), System.ComponentModel.ListSortDirection.Descending)
@@ -327,10 +329,12 @@ Partial Class BuS
                     ' Declining reloads the file and discards the edits.
                     TextLesen()
                 End If
-                ' If the write throws, this is skipped and the text stays marked as changed.
+                ' If the write throws, this is skipped, the text stays marked as changed and the
+                ' error is shown.
                 TextGeändert = False
             End If
         Catch ex As Exception
+            Call BsFu.FehlerMeldung("TextSichern")
         End Try
 
     End Sub

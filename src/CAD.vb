@@ -248,6 +248,7 @@ Class CAD
             With BCadObj.ActiveDocument.ActiveLayer
                 .Lock = False : .LayerOn = True : .Freeze = False 'Layer0 einschalten
             End With
+            Layer0Setzen = True
         Catch ex As Exception
             Layer0Setzen = False
             FehlerMeldung("Layer0Setzen")
@@ -545,15 +546,16 @@ Class CAD
             IO.File.WriteAllText(Temppfad, Code, System.Text.Encoding.Default) 'Code in Datei Speichen und als Lisp einladen
             BefehlAbbruch()
             CommandSend("(load""" + Temppfad + """)(princ) ", True) 'Lisp ausführen und löschen
-            If System.IO.File.Exists(Temppfad) Then IO.File.Delete(Temppfad)
             ' FILEDIA 0 makes file commands ask on the command line. It is set back to 1 after
             ' waiting, regardless of its earlier value.
             ParameterSet("FILEDIA", 0) 'Datei dialog fenster aus Mach die Abfrage befehle Einfacher =(
             If mitEchoBefehl Then ParameterSet("CMDECHO", 1) Else ParameterSet("CMDECHO", 0)  'Befehl in die Befehlzeile schreiben =)
-            BCadObj.ActiveDocument.SendCommand(Befehl + " ")
-            'Warten bis Lisp ausgeführt wurde
+            ' The end events are watched and the flags reset before the command is sent, so an
+            ' end that comes at once is not missed.
             BcadEventsLisp = BCadObj
             Dim Ende As Boolean = False : LispWeiter = False : CommWeiter = False
+            BCadObj.ActiveDocument.SendCommand(Befehl + " ")
+            'Warten bis Lisp ausgeführt wurde
             While Not Ende
                 ' Mode 0 returns at once, 1 waits for EndLisp and 2 waits for EndCommand.
                 Select Case BefehlsEnde
@@ -567,6 +569,8 @@ Class CAD
                 Anhalten(0.5)
             End While
             BcadEventsLisp = Nothing
+            ' The file is deleted only now, as the queued load may run after SendCommand returns.
+            If System.IO.File.Exists(Temppfad) Then IO.File.Delete(Temppfad)
             ParameterSet("FILEDIA", 1)
         End If
     End Sub

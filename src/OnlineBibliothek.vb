@@ -412,6 +412,7 @@ Public Class OnlineBibliothek
         If k = 10 Then
             MsgBox(Sp.Fe(10), MsgBoxStyle.Information Or MsgBoxStyle.MsgBoxSetForeground, Text)
         End If
+        WebCli.Dispose()
     End Function
     ''' <summary>
     ''' Rejects empty names and names of only dots and spaces such as "..", as well as any name

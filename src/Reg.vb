@@ -72,7 +72,7 @@ Class Reg
     Public Shared Function AskVorgabe(ByVal keyName As String, ByVal valueName As String, ByVal value As Object) As Boolean
         Try
             Dim Rückgabe As Object = AskLesen(keyName, valueName)
-            If Rückgabe = Nothing Then
+            If Rückgabe Is Nothing Then
                 My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ASK_ELDABEX\" & keyName, valueName, value)
             End If
             Return True

@@ -171,6 +171,8 @@ Public Class _start
                                     Exit For
                             End Select
                         Catch ex As Exception
+                            ' A file that cannot be copied is reported, and copying goes on.
+                            FehlerMeldung(ResultPrüfm)
                         End Try
                     Next
                     PB1.Visible = False

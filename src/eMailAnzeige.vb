@@ -147,25 +147,29 @@ Public Class eMailAnzeige
             End Select
             Dim eMailAdresse As String = "PROG_REG@musterfirma.example"
             Dim smtpMailserver As String = "smtp.strato" & VonDomain
-            Dim Kennwort As String = "<SMTP_PASSWORD>"
+            ' The account's password is a setting of the program's configuration file.
+            Dim Kennwort As String = Configuration.ConfigurationManager.AppSettings("SmtpKennwort")
 
             Dim rEMailAdresse As String = CStr(Reg.AskLesen("REG", "eMail"))
 
-            Dim mail As New MailMessage(rEMailAdresse, eMailAdresse)
-            mail.IsBodyHtml = True
-            mail.Body = eMailText
-            mail.Priority = MailPriority.Normal
+            ' The message and the client are released after the send, whether it succeeds or not.
+            Using mail As New MailMessage(rEMailAdresse, eMailAdresse)
+                mail.IsBodyHtml = True
+                mail.Body = eMailText
+                mail.Priority = MailPriority.Normal
 
-            Dim SmtpServ As New SmtpClient
-            SmtpServ.Host = smtpMailserver
-            SmtpServ.Port = 25
-            SmtpServ.UseDefaultCredentials = False
-            SmtpServ.DeliveryMethod = SmtpDeliveryMethod.Network
-            SmtpServ.Credentials = New System.Net.NetworkCredential(eMailAdresse, Kennwort)
+                Using SmtpServ As New SmtpClient
+                    SmtpServ.Host = smtpMailserver
+                    SmtpServ.Port = 25
+                    SmtpServ.UseDefaultCredentials = False
+                    SmtpServ.DeliveryMethod = SmtpDeliveryMethod.Network
+                    SmtpServ.Credentials = New System.Net.NetworkCredential(eMailAdresse, Kennwort)
 
-            mail.Subject = Betreff
+                    mail.Subject = Betreff
 
-            SmtpServ.Send(mail)
+                    SmtpServ.Send(mail)
+                End Using
+            End Using
 
             ' Only a send without an exception reaches the confirmation and closes the dialog.
             MsgBox(Sp.Regist(46), MsgBoxStyle.SystemModal Or MsgBoxStyle.Information)

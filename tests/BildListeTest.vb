@@ -69,6 +69,10 @@ Public Class BildListeTest
         Assert.EndsWith("_00003", CStr(B.PB9.Tag))
         Assert.Null(B.PB9.Image)
         Assert.Equal(Color.FromArgb(CInt(Reg.Lesen("Einstellungen", "HFF"))), B.PB9.BackColor)
+        ' A new grid releases the pictures of the old one.
+        Dim Alt = B.PB1.Image
+        B.SP6.Value = 3
+        Assert.Throws(Of ArgumentException)(Function() Alt.Width)
     End Sub
 
     <Fact>
@@ -110,15 +114,17 @@ Public Class BildListeTest
         Auslösen(B.PB1, "MouseMove", New MouseEventArgs(MouseButtons.Left, 0, 10, 10, 0))
         Assert.Null(B.DiaMoveObj)
         B.mDIA_VerschiebenEin.PerformClick()
-        ' Moving on: PB_MouseMove sets DiaMoveObj and hands the picture to DoDragDrop, whose loop waits
-        ' for a real mouse button under Mono; the drop on the target comes as the loop delivers it.
-        B.DiaMoveObj = B.PB1
         Dim Ziehen = Function(Ziel As PictureBox)
                          Dim e As New DragEventArgs(New DataObject(B.PB1.Image), 1, 0, 0, DragDropEffects.Move, DragDropEffects.None)
                          Auslösen(Ziel, "DragOver", e)
                          If e.Effect = DragDropEffects.Move Then Auslösen(Ziel, "DragDrop", e)
                          Return e.Effect
                      End Function
+        ' A drag that did not start on a tile is refused.
+        Assert.Equal(DragDropEffects.None, Ziehen(B.PB64))
+        ' Moving on: PB_MouseMove sets DiaMoveObj and hands the picture to DoDragDrop, whose loop waits
+        ' for a real mouse button under Mono; the drop on the target comes as the loop delivers it.
+        B.DiaMoveObj = B.PB1
         Assert.Equal(DragDropEffects.None, Ziehen(B.PB2))
         Assert.True(File.Exists(Seite() & "00000.WMF"))
         Assert.True(B.PB64.AllowDrop)
@@ -130,6 +136,7 @@ Public Class BildListeTest
         Assert.True(File.Exists(Seite() & "00001.WMF"))
         Assert.Null(B.PB1.Image)
         Assert.Same(B.PB64, B.DiaSelectObj)
+        Assert.Null(B.DiaMoveObj)
     End Sub
 
     <Fact>

@@ -91,6 +91,10 @@ Public Class EinstellungenTest
         Assert.EndsWith(Sicherheit.Versionstext(0), B.Text)
         B.regCodeW.Text = "xyz"
         Assert.Equal({"", ""}, {Reg.Lesen("BuS", "AKCODE"), Reg.Lesen("BuS", "RECODE")})
+        ' The defaults of the next start leave a stored field as it is, a zero too.
+        Reg.AskSchreiben("REG", "PLZ", 0)
+        BsFu.Init()
+        Assert.Equal(0, Reg.AskLesen("REG", "PLZ"))
     End Sub
 
     <Fact>

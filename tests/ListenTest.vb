@@ -25,6 +25,8 @@ Public Class ListenTest
         Dim B = Starten()
         Dim Pfad = Ordner("Zweiter", "A", "B")
         B.SVL_Hinzu(Pfad)
+        ' The added folder becomes the chosen one.
+        Assert.Equal({"A", "B"}, B.SNL.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)))
         B.SVL_Hinzu(Pfad)
         Assert.Equal(2, B.SVL.Rows.Count)
         Dim Z = Zeile(B, "Zweiter")
@@ -68,11 +70,14 @@ Public Class ListenTest
         Assert.Equal(3, B.SVL.Rows.Count)
         Antworte(DialogResult.Yes)
         Wähle(B.SVL, Zeile(B, "Drei"))
+        Directory.Delete(BlockPfad() & "Drei", True)
+        Meldungen.Clear()
         Wähle(B.SVL, Zeile(B, "Zwei"))
+        ' Only the chosen entry is asked about, not the one chosen in its place.
+        Assert.Single(Meldungen)
         Assert.Equal(2, B.SVL.Rows.Count)
         Assert.DoesNotContain("Zwei", CStr(Reg.Lesen("BuS", "VerzeichnisListe")))
         ' Clean up drops the entries whose folder is gone.
-        Directory.Delete(BlockPfad() & "Drei", True)
         Antworte(DialogResult.Yes)
         B.mSVL_Aktuell.PerformClick()
         Assert.Equal({"ASK-Eldabex-Registrierung"}, B.SVL.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(0).Value)))
@@ -129,7 +134,8 @@ Public Class ListenTest
                          End Sub
         Dim X = B.SNL.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = "X").Index
         Umbenennen(X, "Seite0")
-        Assert.Contains(Sp.Ln(14), Meldungen)
+        Umbenennen(X, "seite0")
+        Assert.Equal(2, Meldungen.Where(Function(m) m = Sp.Ln(14)).Count())
         Assert.True(File.Exists(Pfad & "/AskPbl_X_00099.DWG"))
         Umbenennen(X, "Y:a_b")
         Assert.True(File.Exists(Pfad & "/AskPbl_Y a b_00099.DWG"))
