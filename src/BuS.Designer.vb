@@ -991,9 +991,9 @@ Partial Class BuS
         Me.PB25.BackColor = System.Drawing.Color.Transparent
         Me.PB25.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
         Me.PB25.Cursor = System.Windows.Forms.Cursors.Hand
-        InitializeComponentPart2()
-        InitializeComponentPart3()
-        InitializeComponentPart4()
+        InitializeComponentDiaUndListen()
+        InitializeComponentSeitenUndOptionen()
+        InitializeComponentCadUndWerkzeugleiste()
     End Sub
 
 End Class

@@ -5,7 +5,7 @@ Partial Class BuS
     'Das Bearbeiten ist mit dem Windows Form-Designer möglich.
     'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub InitializeComponentPart4()
+    Private Sub InitializeComponentCadUndWerkzeugleiste()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(BuS))
         '
         'regEmailT
