@@ -177,31 +177,31 @@ Class BsFu
         Dim i As Int64
         Dim sign As Int16
         Dim sig As String
-        Dim Edcode As String = ""
+        Dim Ergebnis As String = ""
 
         For i = 0 To laenge - 1
             sig = Text.Substring(i, 1)
             sign = Asc(sig)
             Select Case sign
                 Case Is > 123
-                    Edcode += "%" + Hex(sign)
+                    Ergebnis += "%" + Hex(sign)
                 Case 40 To 58 'Zahlen und Sonderzeichen
-                    Edcode += sig
+                    Ergebnis += sig
                 Case 65 To 90 ' A-Z
-                    Edcode += sig
+                    Ergebnis += sig
                 Case 97 To 122 'a-z 
-                    Edcode += sig
+                    Ergebnis += sig
                 Case 95 '_
-                    Edcode += sig
+                    Ergebnis += sig
                 Case 32
-                    Edcode += "%20"
+                    Ergebnis += "%20"
                 Case 37
-                    Edcode += sig
+                    Ergebnis += sig
                 Case Else
-                    Edcode += "%" + Hex(sign)
+                    Ergebnis += "%" + Hex(sign)
             End Select
         Next
-        Return Edcode
+        Return Ergebnis
     End Function
     Public Shared Sub FormMove(ByVal FO)
         Dim FensterBreite As Int16

@@ -231,7 +231,7 @@ Partial Class BuS
 
     ' ----------------------------------------------------------------------------------------------------------
 
-    Private Sub mnuOp_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tabOp.SelectedIndexChanged
+    Private Sub tabOp_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tabOp.SelectedIndexChanged
         If aktuall Then
             ' The tab is stored only while aktuall is True, so tab changes made by code are not
             ' saved.
@@ -241,7 +241,7 @@ Partial Class BuS
 
     Private Sub OpTabHilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpTabHilfe.Click
 
-        ' The help page follows the tab index stored by mnuOp_SelectedIndexChanged, not the
+        ' The help page follows the tab index stored by tabOp_SelectedIndexChanged, not the
         ' current tab. Indices outside 0 to 6 open nothing.
         Select Case Reg.Lesen(Key, "OpWahl")
             Case 0 : BsFu.HilfeDateiStart("listen.html")

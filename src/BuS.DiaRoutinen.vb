@@ -9,13 +9,13 @@ Partial Class BuS
         Dim atttemp As Object = Nothing
         Dim dwgName As String
         Dim askName As String
-        Dim newEelement As Object = Nothing
+        Dim newElement As Object = Nothing
         Dim neID As Integer
         Dim BildPos As Integer
         Dim Teilsperren As Boolean
         Dim Solid3D As Boolean
         Dim LG As Double
-        Dim Bef213 As Object = Nothing
+        Dim AttreqAlt As Object = Nothing
         BildPos = CType(SNL.SelectedCells(0).RowIndex, Short)
         LG = Convert.ToDouble(Me.LG_Wert.Value)
         Teilsperren = Me.SP4.Checked
@@ -33,9 +33,9 @@ Partial Class BuS
                         Me.Visible = False
                     End If
                     Call CAD.BksSichernWsetzen()
-                    ' The previous ATTREQ value is kept in Bef213 and written back after the
+                    ' The previous ATTREQ value is kept in AttreqAlt and written back after the
                     ' insertion steps.
-                    Bef213 = CAD.ParameterGet("ATTREQ")
+                    AttreqAlt = CAD.ParameterGet("ATTREQ")
                     CAD.ParameterSet("ATTREQ", 0)
                     CAD.ParameterSet("INSUNITS", CInt(Reg.Lesen("CAD", "InsUnits")))
                     If Reg.Lesen("Einstellungen", "Layer0") Then Call CAD.Layer0Setzen()
@@ -99,7 +99,7 @@ Partial Class BuS
                                     If System.IO.File.Exists(dwgName) Then System.IO.File.Delete(dwgName)
                                 Else
                                     MsgBox(Sp.CAD(38), MsgBoxStyle.Critical + MsgBoxStyle.SystemModal + MsgBoxStyle.MsgBoxSetForeground, Sp.BuS(0))
-                                    CAD.ParameterSet("ATTREQ", Bef213)
+                                    CAD.ParameterSet("ATTREQ", AttreqAlt)
                                     Call CAD.BksSetzen()
                                     Call CAD.StatusAnzeige("")
                                     Me.Visible = True
@@ -111,7 +111,7 @@ Partial Class BuS
                             ' these versions; ATTREQ, the UCS and the status text are restored first.
                             Case Else
                                 MsgBox(Sp.Fe(6), MsgBoxStyle.Information + MsgBoxStyle.SystemModal + MsgBoxStyle.MsgBoxSetForeground, Sp.BuS(0))
-                                CAD.ParameterSet("ATTREQ", Bef213)
+                                CAD.ParameterSet("ATTREQ", AttreqAlt)
                                 Call CAD.BksSetzen()
                                 Call CAD.StatusAnzeige("")
                                 Me.Visible = True
@@ -127,24 +127,24 @@ Partial Class BuS
                     Try
 #Region "neuhinzugefügten Namen markieren"
                         ' The inserted block is taken as the last item of CAD.Bereich.
-                        newEelement = CAD.Bereich.Item(CAD.LetztesElement - 1)
+                        newElement = CAD.Bereich.Item(CAD.LetztesElement - 1)
                         Select Case Definitionen.VersionsNr
                             Case 2
                             Case 12
 
                             Case Else
-                                newEelement.Hyperlinks.Add("Nordwerk CAD")
-                                newEelement.Hyperlinks.Item(0).URL = "http://www.nordwerk.example"
-                                newEelement.Hyperlinks.Item(0).URLDescription = "Nordwerk CAD Homepage"
-                                newEelement.Hyperlinks.Item(0).URLNamedLocation = "Jan Beispiel"
+                                newElement.Hyperlinks.Add("Nordwerk CAD")
+                                newElement.Hyperlinks.Item(0).URL = "http://www.nordwerk.example"
+                                newElement.Hyperlinks.Item(0).URLDescription = "Nordwerk CAD Homepage"
+                                newElement.Hyperlinks.Item(0).URLNamedLocation = "Jan Beispiel"
                         End Select
 #End Region
 
 #Region "ATT korekte der einfügung durchführen"
 
                         If Reg.Lesen("Einstellungen", "AttEditAnzeigen") Then
-                            If newEelement.hasAttributes Then
-                                atttemp = newEelement.getAttributes
+                            If newElement.hasAttributes Then
+                                atttemp = newElement.getAttributes
                                 If UBound(atttemp) >= 0 Then
 
                                     Dim Anführungszeichen As String = """"
@@ -163,7 +163,7 @@ Partial Class BuS
                         If Teilsperren = True Then
                             Dim i As Short
                             Dim newSolid As Array
-                            newSolid = newEelement.explode
+                            newSolid = newElement.explode
                             Dim up3dsolid As Object = Nothing
                             Dim updatesolid As Object = Nothing
                             Dim ThisLayerName As String
@@ -218,7 +218,7 @@ Partial Class BuS
 
                             ' den orginal Block auch löschen
                             Try
-                                newEelement.delete()
+                                newElement.delete()
                             Catch ex As Exception
                             End Try
                         End If
@@ -232,7 +232,7 @@ Partial Class BuS
                             Dim xname As String
                             Dim x As Short
                             Dim newSolid As Array
-                            newSolid = newEelement.explode
+                            newSolid = newElement.explode
                             For x = 0 To newSolid.Length - 1
                                 xname = newSolid(x).objectname
                                 If xname = "AcDbRegion" Then
@@ -243,7 +243,7 @@ Partial Class BuS
                                     newSolid(x).update()
                                 End If
                             Next
-                            newEelement.delete()
+                            newElement.delete()
                         End If
 #End Region
 
@@ -268,18 +268,18 @@ Partial Class BuS
                                 attENR = readinfo(2)
                             End If
 
-                            newEelement = CAD.Bereich.Item(neID - 1)
+                            newElement = CAD.Bereich.Item(neID - 1)
                             ' The length is passed only for 3D solids, and 0 is passed otherwise.
                             If Solid3D Then
-                                If attTYPE <> "" Then CAD.ASK_TeileNrSchreiben(newEelement, attTYPE, attENR, LG, 0, 0)
+                                If attTYPE <> "" Then CAD.ASK_TeileNrSchreiben(newElement, attTYPE, attENR, LG, 0, 0)
                             Else
-                                If attTYPE <> "" Then CAD.ASK_TeileNrSchreiben(newEelement, attTYPE, attENR, 0, 0, 0)
+                                If attTYPE <> "" Then CAD.ASK_TeileNrSchreiben(newElement, attTYPE, attENR, 0, 0, 0)
                             End If
                         End If
 #End Region
                     Catch ex As Exception
                     End Try
-                    CAD.ParameterSet("ATTREQ", Bef213)
+                    CAD.ParameterSet("ATTREQ", AttreqAlt)
                     Call CAD.BksSetzen()
                     Call CAD.StatusAnzeige("")
                     Exit Try
@@ -298,7 +298,7 @@ Partial Class BuS
                 Try
                     Call CAD.BksSetzen()
                     Call CAD.StatusAnzeige("")
-                    If Bef213 IsNot Nothing Then CAD.ParameterSet("ATTREQ", Bef213)
+                    If AttreqAlt IsNot Nothing Then CAD.ParameterSet("ATTREQ", AttreqAlt)
                 Catch ex1 As Exception
                 End Try
             End Try
@@ -458,38 +458,38 @@ Partial Class BuS
 #Region "Routine DIA markieren"
     Private Sub DiaMarkieren(ByVal BildObj As System.Windows.Forms.PictureBox)
         Try
-            ' Bool(0) shows the buttons for an existing block and Bool(1) the create button. An
-            ' empty picture means only creation is offered.
-            Dim Bool(1) As Boolean
-            Dim padd As New Padding
-            padd.All = 5
-            Dim pnor As New Padding
-            pnor.All = 1
+            ' Sichtbar(0) shows the buttons for an existing block and Sichtbar(1) the create
+            ' button. An empty picture means only creation is offered.
+            Dim Sichtbar(1) As Boolean
+            Dim RandMarkiert As New Padding
+            RandMarkiert.All = 5
+            Dim RandNormal As New Padding
+            RandNormal.All = 1
             ' The text of the old selection is saved before switching, and the text of the new one
             ' is read afterwards.
             Call TextSichern()
             If Me.DiaSelectObj IsNot Nothing Then
                 ' A margin of 1 is normal, and 5 marks the selected picture.
-                DiaSelectObj.Margin = pnor
+                DiaSelectObj.Margin = RandNormal
             End If
             Me.DiaSelectObj = BildObj
             If Me.DiaSelectObj IsNot Nothing Then
-                DiaSelectObj.Margin = padd
+                DiaSelectObj.Margin = RandMarkiert
             End If
             Call TextLesen()
             Call TextMnuAnzeigen()
 
             If BildObj.Image Is Nothing Then
-                Bool = {False, True}
+                Sichtbar = {False, True}
             Else
-                Bool = {True, False}
+                Sichtbar = {True, False}
             End If
 
-            mDIA_Einfügen.Visible = Bool(0)
-            mDIA_Öffnen.Visible = Bool(0)
-            mDIA_Zoom.Visible = Bool(0)
-            mDIA_Löschen.Visible = Bool(0)
-            mDIA_Erstellen.Visible = Bool(1)
+            mDIA_Einfügen.Visible = Sichtbar(0)
+            mDIA_Öffnen.Visible = Sichtbar(0)
+            mDIA_Zoom.Visible = Sichtbar(0)
+            mDIA_Löschen.Visible = Sichtbar(0)
+            mDIA_Erstellen.Visible = Sichtbar(1)
             ' Last, as a tile without a .WMF file throws here and the buttons above are already set.
             If ZoomWmf.Visible Then
                 ZoomWmf.Bild.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(Me.DiaSelectObj.Tag & ".WMF")))

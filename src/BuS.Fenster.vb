@@ -17,7 +17,7 @@ Partial Friend Class BuS
     ''' Load restores list state, options, CAD settings, registration fields and the window layout
     ''' from the registry. The window bounds come last.
     ''' </summary>
-    Public Sub BV_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Public Sub BuS_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         'Der Listenplatz wird zugewiesen
         mDIA.Cursor = Cursors.Hand
         '--Damit Bilder durch Ziehen übertragen werden können
@@ -33,7 +33,7 @@ Partial Friend Class BuS
 
         'Die Sachen mit der Regestry werden angegangen
         tabOp.SelectedIndex = Reg.Lesen(Key, "OpWahl")
-        SNL_EigabeEinAus()
+        SNL_EingabeEinAus()
         mSVL.Cursor = Cursors.Hand
         ' The checks run in order and each runs only if the one before returned True.
         If SVL_ListeAK(True) = True Then If SNL_ListeAK() Then DIA_ListeAk() ' Listi überprüfung

@@ -11,12 +11,12 @@ Partial Class BuS
         Dim NeuEintrag As Boolean = False
         Dim F_Liste As Array
         Dim SP_Array As Array
-        For i16 As Int16 = 0 To (SVL.Rows.Count - 1)
+        For i As Int16 = 0 To (SVL.Rows.Count - 1)
             ' Stored paths end with "\", so the new path is compared with one added.
-            If SelectedPath & "\" = SVL.Rows(i16).Cells("SVL_Pfad").Value.ToString Then
+            If SelectedPath & "\" = SVL.Rows(i).Cells("SVL_Pfad").Value.ToString Then
                 NeuEintrag = True
                 SVL.ClearSelection()
-                SVL.Rows(i16).Selected = True
+                SVL.Rows(i).Selected = True
                 ' If the grid cannot be refreshed, the project-number list is not rebuilt.
                 If SVL_ListeAK(False) = False Then Exit For
 
@@ -84,7 +84,7 @@ Partial Class BuS
     Private Function SVL_ListeAK(Optional ByVal vonRegEinlesn As Boolean = False) As Boolean
         Dim old_aktuall As Boolean = aktuall
         aktuall = False
-        Dim i16 As Int16
+        Dim i As Int16
         Dim NewEnt As Int16 = 0
         Dim Id_Array As Array
         Dim Sp_Array As Array
@@ -98,8 +98,8 @@ Partial Class BuS
                 ' An empty stored string splits into one empty element, which counts as no
                 ' entries.
                 If Id_Array(0) <> "" Then
-                    For i16 = 0 To (Id_Array.Length - 1)
-                        Sp_Array = Id_Array(i16).ToString.Split("|")
+                    For i = 0 To (Id_Array.Length - 1)
+                        Sp_Array = Id_Array(i).ToString.Split("|")
                         NewEnt = SVL.Rows.Add
                         SVL.Rows(NewEnt).Cells("SVL_Bezeichnung").Value = Sp_Array(0)
                         SVL.Rows(NewEnt).Cells("SVL_Pfad").Value = Sp_Array(1)
@@ -153,10 +153,10 @@ Partial Class BuS
     ''' </summary>
     Private Sub SVL_EinträgeSichern()
         Dim SpeicherString As String = ""
-        For i16 As Int16 = 0 To (SVL.Rows.Count - 1)
+        For i As Int16 = 0 To (SVL.Rows.Count - 1)
             ' Names and paths must not contain "|" or "♪", or the list splits wrongly when
             ' SVL_ListeAK reads it back.
-            SpeicherString = SpeicherString & SVL.Rows(i16).Cells("SVL_Bezeichnung").Value & "|" & SVL.Rows(i16).Cells("SVL_Pfad").Value & "|" & SVL.Rows(i16).Cells("SVL_SNgewählt").Value & "♪"
+            SpeicherString = SpeicherString & SVL.Rows(i).Cells("SVL_Bezeichnung").Value & "|" & SVL.Rows(i).Cells("SVL_Pfad").Value & "|" & SVL.Rows(i).Cells("SVL_SNgewählt").Value & "♪"
 
         Next
         ' An empty grid stores "", which SVL_ListeAK treats as an empty list.
@@ -168,12 +168,12 @@ Partial Class BuS
         ' The menu follows the grid's current row order, so it matches the sort.
         mnuTsSVL.Items.Clear()
 
-        For i16 As Int16 = 0 To (SVL.Rows.Count - 1)
-            mnuTsSVL.Items.Add(SVL.Rows(i16).Cells("SVL_Bezeichnung").Value.ToString)
+        For i As Int16 = 0 To (SVL.Rows.Count - 1)
+            mnuTsSVL.Items.Add(SVL.Rows(i).Cells("SVL_Bezeichnung").Value.ToString)
         Next
     End Sub
 
-    Private Sub SNL_EigabeEinAus()
+    Private Sub SNL_EingabeEinAus()
         If CBool(Reg.Lesen("Einstellungen", "LN_EigabeEin")) Then
             mSNL_Eingabe.Text = "▼"
             SNL_Eingabe.Visible = True
@@ -187,7 +187,7 @@ Partial Class BuS
     ''' Bestückt die Projektnummer Liste mit Einträgen aus den AskPbl Dateinen. Returned "False" bei keinen Einträgen.
     ''' </summary>
     Private Function SNL_ListeAK() As Boolean
-        Dim old_aktuell As Boolean = aktuall
+        Dim old_aktuall As Boolean = aktuall
         Dim NewEnt As Int16
         Dim Id_Array As Array
         Dim Sp_Array As Array
@@ -209,8 +209,8 @@ Partial Class BuS
             Else
                 If System.IO.Directory.Exists(Pfad) Then
                     Id_Array = Directory.GetFiles(Pfad, "AskPbl_*.TXT")
-                    For i16 As Int16 = 0 To (Id_Array.Length - 1)
-                        Sp_Array = Id_Array(i16).ToString.Split("_")
+                    For i As Int16 = 0 To (Id_Array.Length - 1)
+                        Sp_Array = Id_Array(i).ToString.Split("_")
                         NewEnt = SNL.Rows.Add((Sp_Array(Sp_Array.Length - 2)))
                     Next
                     If Reg.Lesen(Key, "SNL_Sort") = "Descending" Then
@@ -229,12 +229,12 @@ Partial Class BuS
             Else
                 SLD.Visible = True
                 ' Reselects the number stored for this folder and loads that project's settings.
-                Dim SNausSvl_25 As String = SVL.Rows(SVL.SelectedRows(0).Index).Cells("SVL_SNgewählt").Value.ToString
-                For i16 As Int16 = 0 To (SNL.Rows.Count - 1)
-                    If SNL.Rows(i16).Cells("SNL_SP1").Value.ToString = SNausSvl_25 Then
-                        SNL.CurrentCell = SNL.Rows(i16).Cells("SNL_SP1")
-                        SNL.Rows(i16).Selected = True
-                        SNL.Rows(i16).Cells("SNL_SP1").Selected = True
+                Dim SeiteGewählt As String = SVL.Rows(SVL.SelectedRows(0).Index).Cells("SVL_SNgewählt").Value.ToString
+                For i As Int16 = 0 To (SNL.Rows.Count - 1)
+                    If SNL.Rows(i).Cells("SNL_SP1").Value.ToString = SeiteGewählt Then
+                        SNL.CurrentCell = SNL.Rows(i).Cells("SNL_SP1")
+                        SNL.Rows(i).Selected = True
+                        SNL.Rows(i).Cells("SNL_SP1").Selected = True
                         SNL_EingabeLesen()
                         LG.Visible = CBool(SP3.Checked)
                         Exit For
@@ -251,25 +251,25 @@ Partial Class BuS
         Catch ex As Exception
             SNL_ListeAK = False
         End Try
-        aktuall = old_aktuell
+        aktuall = old_aktuall
     End Function
 
     Private Sub SNL_Erstellen()
 
-        Dim li As Boolean
+        Dim old_aktuall As Boolean
         Dim SmSL As String = ""
 
         mnuTsSNL.Items.Clear()
-        For i16 As Int16 = 0 To (SNL.Rows.Count - 1)
-            mnuTsSNL.Items.Add(SNL.Rows(i16).Cells("SNL_SP1").Value.ToString)
-            If SNL.Rows(i16).Cells("SNL_SP1").Selected = True Then SmSL = SNL.Rows(i16).Cells("SNL_SP1").Value.ToString
+        For i As Int16 = 0 To (SNL.Rows.Count - 1)
+            mnuTsSNL.Items.Add(SNL.Rows(i).Cells("SNL_SP1").Value.ToString)
+            If SNL.Rows(i).Cells("SNL_SP1").Selected = True Then SmSL = SNL.Rows(i).Cells("SNL_SP1").Value.ToString
 
         Next
-        li = aktuall
+        old_aktuall = aktuall
         ' aktuall is held False while the menu text is set, then restored.
         aktuall = False
         mnuTsSNL.Text = SmSL
-        aktuall = li
+        aktuall = old_aktuall
     End Sub
 
     Private Sub SNL_EingabeLesen()
@@ -341,7 +341,7 @@ Partial Class BuS
 
     Private Sub TextLesen()
         Const True_ As Boolean = True
-        Dim Old_aktuall As Boolean = aktuall
+        Dim old_aktuall As Boolean = aktuall
         Dim InfoDatei As String
         Dim ReadFileArray As Array
         Try
@@ -367,9 +367,9 @@ Partial Class BuS
                     If ReadFileArray.Length > 1 Then InfoEditTeileNr.Text = ReadFileArray(1) Else InfoEditTeileNr.Text = ""
                     If ReadFileArray.Length > 2 Then InfoEditTeileMaß.Text = ReadFileArray(2) Else InfoEditTeileMaß.Text = ""
             End Select
-            aktuall = Old_aktuall
+            aktuall = old_aktuall
         Catch ex As Exception
-            aktuall = Old_aktuall
+            aktuall = old_aktuall
         End Try
 
     End Sub
@@ -400,68 +400,68 @@ Partial Class BuS
         Dim AktPicBox As Control
         Dim BgF As Color
         Dim MCl As Color
-        Dim Ips_Bg As Integer
-        Dim SelB_Obj As PictureBox = Nothing
-        Dim TempImg As Image = Nothing
+        Dim Schritte As Integer
+        Dim NeuesBild As PictureBox = Nothing
+        Dim BildInhalt As Image = Nothing
         AktPicBox = DiaSelectObj
         BgF = Color.FromArgb(CInt(Reg.Lesen("Einstellungen", "HFB")))
         MCl = Color.FromArgb(CInt(Reg.Lesen("Einstellungen", "HFF")))
 
-        Dim AktPic_Ro_I16 As Int16 = SLD.GetRow(AktPicBox)
-        Dim AktPic_Co_I16 As Int16 = SLD.GetColumn(AktPicBox)
+        Dim Zeile As Int16 = SLD.GetRow(AktPicBox)
+        Dim Spalte As Int16 = SLD.GetColumn(AktPicBox)
         Dim AktSNL_Row_I16 As Int16 = SNL.SelectedCells(0).RowIndex
-        Dim Sl_Bx_W_16 As Int16 = CShort(SP5.Value)
-        Dim Sl_Bx_H_16 As Int16 = CShort(SP6.Value)
+        Dim SpaltenZahl As Int16 = CShort(SP5.Value)
+        Dim ZeilenZahl As Int16 = CShort(SP6.Value)
 
         If vor Then
-            Do Until (TempImg IsNot Nothing)
+            Do Until (BildInhalt IsNot Nothing)
 
                 ' Walks the grid row by row with SP5 columns and SP6 rows. In a 3x2 grid, (2,0)
                 ' moves to (0,1) and (2,1) wraps to (0,0). Cells without an image are skipped.
-                If AktPic_Co_I16 = Sl_Bx_W_16 - 1 Then
-                    AktPic_Co_I16 = 0
-                    AktPic_Ro_I16 += 1
+                If Spalte = SpaltenZahl - 1 Then
+                    Spalte = 0
+                    Zeile += 1
                 Else
-                    AktPic_Co_I16 += 1
+                    Spalte += 1
                 End If
 
-                If AktPic_Ro_I16 > Sl_Bx_H_16 - 1 Then
-                    AktPic_Co_I16 = 0
-                    AktPic_Ro_I16 = 0
+                If Zeile > ZeilenZahl - 1 Then
+                    Spalte = 0
+                    Zeile = 0
 
                 End If
 
-                SelB_Obj = CType(SLD.GetControlFromPosition(AktPic_Co_I16, AktPic_Ro_I16), PictureBox)
-                TempImg = SelB_Obj.Image
-                Ips_Bg += 1
+                NeuesBild = CType(SLD.GetControlFromPosition(Spalte, Zeile), PictureBox)
+                BildInhalt = NeuesBild.Image
+                Schritte += 1
                 ' Gives up after 100 steps, so a grid with no images cannot loop forever. Nothing
                 ' is marked, and a picture more than 100 cells away is never reached.
-                If Ips_Bg > 100 Then Exit Sub
+                If Schritte > 100 Then Exit Sub
             Loop
         Else
-            Do Until TempImg IsNot Nothing
+            Do Until BildInhalt IsNot Nothing
 
-                If AktPic_Co_I16 > 0 Then
-                    AktPic_Co_I16 -= 1
+                If Spalte > 0 Then
+                    Spalte -= 1
                 Else
                     ' Moving back from column 0 goes to the last column of the previous row; past
                     ' row 0 it wraps to the bottom-right cell.
-                    AktPic_Co_I16 = Sl_Bx_W_16 - 1
-                    AktPic_Ro_I16 -= 1
+                    Spalte = SpaltenZahl - 1
+                    Zeile -= 1
                 End If
 
-                If AktPic_Ro_I16 < 0 Then
-                    AktPic_Co_I16 = Sl_Bx_W_16 - 1
-                    AktPic_Ro_I16 = Sl_Bx_H_16 - 1
+                If Zeile < 0 Then
+                    Spalte = SpaltenZahl - 1
+                    Zeile = ZeilenZahl - 1
                 End If
 
-                SelB_Obj = CType(SLD.GetControlFromPosition(AktPic_Co_I16, AktPic_Ro_I16), PictureBox)
-                TempImg = SelB_Obj.Image
-                Ips_Bg += 1
-                If Ips_Bg > 100 Then Exit Sub
+                NeuesBild = CType(SLD.GetControlFromPosition(Spalte, Zeile), PictureBox)
+                BildInhalt = NeuesBild.Image
+                Schritte += 1
+                If Schritte > 100 Then Exit Sub
             Loop
         End If
-        If SelB_Obj IsNot Nothing Then DiaMarkieren(SelB_Obj)
+        If NeuesBild IsNot Nothing Then DiaMarkieren(NeuesBild)
 
     End Sub
 

@@ -7,7 +7,7 @@ Partial Class BuS
 
 #Region "Formelauswahl"
     Private Sub SNL_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles SNL.CellEndEdit
-        Dim SeitenInd, DelDaten As Short, SeitenInh As Array
+        Dim SeitenInd, DateiNr As Short, SeitenInh As Array
         Dim SeitenPfad, SeitenNeu, SeitenTemp, SeitenAltUmbenennen As String
         ' aktuall is False while the form changes grids and controls itself. The change handlers
         ' below skip their registry and file writes while it is off.
@@ -33,12 +33,12 @@ Partial Class BuS
                 SeitennamenNach = SeitennamenNach.Replace(">", " ")
                 SeitennamenNach = SeitennamenNach.Replace("_", " ")
                 SNL.Rows(e.RowIndex).Cells("SNL_SP1").Value = SeitennamenNach
-                For DelDaten = 0 To SeitenInh.Length - 1
+                For DateiNr = 0 To SeitenInh.Length - 1
                     ' Any file that already carries the new name between underscores, in any
                     ' letter case, counts as a duplicate, unless the page only changes the case of
                     ' its own name. The edit is undone, and the flag and the grid are restored
                     ' before leaving.
-                    If InStr(SeitenInh(DelDaten).ToString, "_" & SeitennamenNach & "_", CompareMethod.Text) <> 0 And SeitennamenNach.ToUpper <> SeitennamenVor.ToUpper Then
+                    If InStr(SeitenInh(DateiNr).ToString, "_" & SeitennamenNach & "_", CompareMethod.Text) <> 0 And SeitennamenNach.ToUpper <> SeitennamenVor.ToUpper Then
                         MsgBox(Sp.Ln(14), vbSystemModal + vbMsgBoxSetForeground + MsgBoxStyle.Information, Sp.BuS(0))
                         SNL.Rows(e.RowIndex).Cells("SNL_SP1").Value = SeitennamenVor
                         aktuall = True
@@ -49,14 +49,14 @@ Partial Class BuS
                 SVL.Rows(SVL.SelectedRows(0).Index).Cells("SVL_SNgewählt").Value = SNL.Rows(e.RowIndex).Cells("SNL_SP1").Value
             End If
             SeitenAltUmbenennen = Reg.Lesen("Pfad", "Temp") & "temp.ASK"
-            For DelDaten = 0 To SeitenInh.Length - 1
+            For DateiNr = 0 To SeitenInh.Length - 1
                 ' This match ignores case, as the duplicate check above does.
-                If InStr(SeitenInh(DelDaten).ToString.ToUpper, "_" & SeitennamenVor.ToUpper & "_") <> 0 Then
-                    SeitenTemp = CStr(SeitenInh(DelDaten))
+                If InStr(SeitenInh(DateiNr).ToString.ToUpper, "_" & SeitennamenVor.ToUpper & "_") <> 0 Then
+                    SeitenTemp = CStr(SeitenInh(DateiNr))
                     ' Keeps the old suffix from the last underscore on. InStrRev is 1-based, so
                     ' subtracting 1 gives the 0-based Substring start. For "ab_c.TXT", InStrRev
                     ' returns 3 and Substring(2) yields "_c.TXT".
-                    SeitenNeu = SeitenPfad & DateiKennung & SeitennamenNach & SeitenInh(DelDaten).ToString.Substring(InStrRev(SeitenTemp, "_") - 1)
+                    SeitenNeu = SeitenPfad & DateiKennung & SeitennamenNach & SeitenInh(DateiNr).ToString.Substring(InStrRev(SeitenTemp, "_") - 1)
                     If System.IO.File.Exists(SeitenTemp) Then
                         If System.IO.File.Exists(SeitenAltUmbenennen) Then System.IO.File.Delete(SeitenAltUmbenennen)
                         ' The rename goes through the temp file: copy out, delete the original,
@@ -76,7 +76,7 @@ Partial Class BuS
     End Sub
 
     Private Sub mSNL_NeueSeite_Click(sender As Object, e As EventArgs) Handles mSNL_NeueSeite.Click
-        Dim Separorschreiben As String, ProjektPfad As String
+        Dim SeitenDatei As String, ProjektPfad As String
         Dim SeitenNameNeu As Array
         Dim SeitenInh As Array, AktivDateiname, DateiSph, NummerDateien As String, DateiInh As String = " "
         Dim NummerSeite As Short
@@ -113,9 +113,9 @@ Partial Class BuS
         SNText(6) = CStr(4)
         SeitenNameSchreiben = SNText
         SVL.Rows(SVL.SelectedRows(0).Index).Cells("SVL_SNgewählt").Value = SeitenNameSchreiben(0).ToString
-        Separorschreiben = ProjektPfad & DateiKennung & SeitenNameSchreiben(0) & "_.TXT"
-        If System.IO.File.Exists(Separorschreiben) Then System.IO.File.Delete(Separorschreiben)
-        System.IO.File.WriteAllLines(Separorschreiben, SeitenNameSchreiben)
+        SeitenDatei = ProjektPfad & DateiKennung & SeitenNameSchreiben(0) & "_.TXT"
+        If System.IO.File.Exists(SeitenDatei) Then System.IO.File.Delete(SeitenDatei)
+        System.IO.File.WriteAllLines(SeitenDatei, SeitenNameSchreiben)
         If SNL_ListeAK() Then DIA_ListeAk()
         aktuall = True
     End Sub
@@ -164,7 +164,7 @@ Partial Class BuS
         Else
             Reg.Schreiben("Einstellungen", "LN_EigabeEin", "True")
         End If
-        SNL_EigabeEinAus()
+        SNL_EingabeEinAus()
     End Sub
 
     Private Sub mSNL_PfadZeigen_Click(sender As Object, e As EventArgs) Handles mSNL_PfadZeigen.Click
@@ -203,7 +203,7 @@ Partial Class BuS
         SP2.CheckedChanged,
         SP7.CheckedChanged,
         SP9_3.CheckedChanged
-        Dim Separorschreiben As String, ProjektPfad As String, AktSeite As String
+        Dim SeitenDatei As String, ProjektPfad As String, AktSeite As String
         Dim SeitennameSchreiben(12) As String
         If aktuall = False Then Exit Sub
         ' Any error, for example no selected page row, is swallowed so the layout below still
@@ -213,7 +213,7 @@ Partial Class BuS
             AktSeite = SNL.SelectedRows(0).Cells.Item(0).Value.ToString
             ' The line order is the page file format. 0 is the name, 1 the save time, 5 and 6 the
             ' grid columns and rows, 8 the SP8 value, and the rest are check states.
-            Separorschreiben = ProjektPfad & DateiKennung & AktSeite & "_.TXT"
+            SeitenDatei = ProjektPfad & DateiKennung & AktSeite & "_.TXT"
             SeitennameSchreiben(0) = AktSeite
             SeitennameSchreiben(1) = Date.Now.ToString
             SeitennameSchreiben(2) = CStr(SP2.Checked)  'Ja/Nein
@@ -228,8 +228,8 @@ Partial Class BuS
             SeitennameSchreiben(11) = CStr(SP9_2.Checked)  'Ja/Nein
             SeitennameSchreiben(12) = CStr(SP9_3.Checked)  'Ja/Nein
 
-            If System.IO.File.Exists(Separorschreiben) Then System.IO.File.Delete(Separorschreiben)
-            System.IO.File.WriteAllLines(Separorschreiben, SeitennameSchreiben)
+            If System.IO.File.Exists(SeitenDatei) Then System.IO.File.Delete(SeitenDatei)
+            System.IO.File.WriteAllLines(SeitenDatei, SeitennameSchreiben)
         Catch ex As Exception
         End Try
         Select Case sender.name
@@ -258,7 +258,7 @@ Partial Class BuS
         Reg.Schreiben(Key, "LG", LG_Wert.Value)
     End Sub
 
-    Private Sub D1M_Click(sender As Object, e As EventArgs) Handles LG_Messen.Click
+    Private Sub LG_Messen_Click(sender As Object, e As EventArgs) Handles LG_Messen.Click
         If aktuall = True Then Eingabe_Messen(Me, LG_Wert)
     End Sub
 
@@ -274,25 +274,25 @@ Partial Class BuS
         TextMnuAnzeigen()
     End Sub
 
-    Private Sub InfoEdit_Text_TextChanged(sender As Object, e As EventArgs) Handles InfoEditTeileText.TextChanged
+    Private Sub InfoEditTeileText_TextChanged(sender As Object, e As EventArgs) Handles InfoEditTeileText.TextChanged
         If aktuall = False Then Exit Sub
         TextGeändert = True
         TextMnuAnzeigen()
     End Sub
 
-    Private Sub mnuTsBack_Back_Click_1(sender As Object, e As EventArgs) Handles mnuTeBack.Click
+    Private Sub mnuTeBack_Click(sender As Object, e As EventArgs) Handles mnuTeBack.Click
         TextVorZurück(False)
     End Sub
-    Private Sub mnuTsNext_Click(sender As Object, e As EventArgs) Handles mnuTeNext.Click
+    Private Sub mnuTeNext_Click(sender As Object, e As EventArgs) Handles mnuTeNext.Click
         TextVorZurück(True)
     End Sub
 
-    Private Sub mnuTsSichern_Click_(sender As Object, e As EventArgs) Handles mnuTeSichern.Click
+    Private Sub mnuTeSichern_Click(sender As Object, e As EventArgs) Handles mnuTeSichern.Click
         TextSichern()
         TextMnuAnzeigen()
     End Sub
 
-    Private Sub mnuTsLöschen_Click(sender As Object, e As EventArgs) Handles mnuTeLöschen.Click
+    Private Sub mnuTeLöschen_Click(sender As Object, e As EventArgs) Handles mnuTeLöschen.Click
         Dim InfoD As String
         If MsgBox(Sp.Te(10), vbSystemModal + vbMsgBoxSetForeground + MsgBoxStyle.Question + MsgBoxStyle.YesNo, Sp.BuS(0)) = MsgBoxResult.No Then Exit Sub
         ' The part notes live beside the block file, named after the path in the thumbnail's Tag
@@ -321,7 +321,7 @@ Partial Class BuS
         TextGeändert = True
     End Sub
 
-    Private Sub mnuTsRefListe_Click(sender As Object, e As EventArgs) Handles mnuTeRefListe.Click
+    Private Sub mnuTeRefListe_Click(sender As Object, e As EventArgs) Handles mnuTeRefListe.Click
         Dim PMPath As String, PMAktivOk As Boolean, PMExeName As String
         PMPath = Reg.PmLesen("Pfad", "App")
         ' The message shows unless the program was actually launched. That covers no path, no
@@ -343,7 +343,7 @@ Partial Class BuS
         If PMAktivOk = True Then MsgBox(Sp.BuS(2), vbSystemModal + vbMsgBoxSetForeground + MsgBoxStyle.Information, Sp.BuS(0))
     End Sub
 
-    Private Sub DIA_HintergrundFarbe_Click(sender As Object, e As EventArgs) Handles DIA_HintergrundFarbeBelegt.Click
+    Private Sub DIA_HintergrundFarbeBelegt_Click(sender As Object, e As EventArgs) Handles DIA_HintergrundFarbeBelegt.Click
         Dim AbfrageHintergrundFarbe As New ColorDialog
         If AbfrageHintergrundFarbe.ShowDialog = DialogResult.Cancel Then Exit Sub
         Reg.Schreiben("Einstellungen", "HFB", AbfrageHintergrundFarbe.Color.ToArgb)
@@ -389,7 +389,7 @@ Partial Class BuS
         Next
     End Sub
 
-    Private Sub Sprache_D_CheckedChanged_1(sender As Object, e As EventArgs) Handles Sprache_D.CheckedChanged
+    Private Sub Sprache_D_CheckedChanged(sender As Object, e As EventArgs) Handles Sprache_D.CheckedChanged
         ' CheckedChanged also fires on the radio button being unchecked. Only the newly checked
         ' one switches the language.
         If aktuall = True And Sprache_D.Checked = True Then
@@ -404,7 +404,7 @@ Partial Class BuS
         End If
     End Sub
 
-    Private Sub Sprache_E_CheckedChanged_1(sender As Object, e As EventArgs) Handles Sprache_E.CheckedChanged
+    Private Sub Sprache_E_CheckedChanged(sender As Object, e As EventArgs) Handles Sprache_E.CheckedChanged
         If aktuall = True And Sprache_E.Checked = True Then
             SpracheNr = 1
             Reg.Schreiben("Einstellungen", "SpracheNr", SpracheNr)
@@ -482,12 +482,12 @@ Partial Class BuS
         End If
     End Sub
 
-    Private Sub Scale_ValueChanged(sender As Object, e As EventArgs) Handles ScaleW.ValueChanged
+    Private Sub ScaleW_ValueChanged(sender As Object, e As EventArgs) Handles ScaleW.ValueChanged
         If aktuall = False Then Exit Sub
         Reg.Schreiben("CAD", "Scale", ScaleW.Value)
     End Sub
 
-    Private Sub CAD_Layer0Ein_Checked(sender As Object, e As EventArgs) Handles CAD_Layer0Ein.CheckedChanged
+    Private Sub CAD_Layer0Ein_CheckedChanged(sender As Object, e As EventArgs) Handles CAD_Layer0Ein.CheckedChanged
         If aktuall = False Then Exit Sub
         Reg.Schreiben("Einstellungen", "Layer0", CAD_Layer0Ein.Checked)
     End Sub

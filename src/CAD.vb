@@ -413,9 +413,9 @@ Class CAD
 #End Region
 
 #Region "Xdaten"
-    Public Shared Function ASK_TeileNrSchreiben(ByVal Elemet As Object, ByVal TeileNr As String, ByVal Maß As String, ByVal Länge As Double, ByVal Breite As Double, ByVal Höhe As Double) As Boolean
+    Public Shared Function ASK_TeileNrSchreiben(ByVal Element As Object, ByVal TeileNr As String, ByVal Maß As String, ByVal Länge As Double, ByVal Breite As Double, ByVal Höhe As Double) As Boolean
         Try
-            Dim Zeiger As BricscadDb.AcadEntity = Elemet
+            Dim Zeiger As BricscadDb.AcadEntity = Element
             Dim XDataType(5) As Integer, Wert(5) As Object
             ' The 1001 group with the application name comes first. The 1000 entries are strings
             ' and the 1040 entries are reals, in the same order in both arrays.

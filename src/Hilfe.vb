@@ -24,7 +24,7 @@ Public Class Hilfe
         FormMove(Me)
     End Sub
 
-    Private Sub Form_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
+    Private Sub Hilfe_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         If aktuall = True Then
             ' Only the normal-state size is stored, so a maximized window keeps its restore size.
             If WindowState = FormWindowState.Normal Then
@@ -66,7 +66,7 @@ Public Class Hilfe
         WebBrowser.GoForward()
     End Sub
 
-    Private Sub Drucken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDrucken.Click
+    Private Sub mnuDrucken_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuDrucken.Click
         WebBrowser.ShowPrintPreviewDialog()
     End Sub
 

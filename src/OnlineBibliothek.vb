@@ -156,21 +156,21 @@ Public Class OnlineBibliothek
     Private Sub L_AfterSelect(ByVal sender As Object, ByVal e As TreeViewEventArgs) Handles L.AfterSelect
         Try
             If BsFu.InternetOk Then
-                Dim VU As String = BsFu.URLEncode(CStr(e.Node.Tag))
-                Dim NU As String
+                Dim Quelle As String = BsFu.URLEncode(CStr(e.Node.Tag))
+                Dim Ziel As String
                 ' InStrRev is 1-based, so as a 0-based start it skips the last slash: for
                 ' "a/b.WMF" it returns 2 and Substring(2) gives "b.WMF". Folder tags end in "/",
                 ' so the rest is empty and the preview is cleared.
-                If Not IstDateiname(VU.Substring(InStrRev(VU, "/"))) Then
+                If Not IstDateiname(Quelle.Substring(InStrRev(Quelle, "/"))) Then
                     Bild.Image = Nothing
                     Exit Sub
                 End If
-                NU = Reg.Lesen("Pfad", "Temp").ToString & VU.Substring(InStrRev(VU, "/"))
+                Ziel = Reg.Lesen("Pfad", "Temp").ToString & Quelle.Substring(InStrRev(Quelle, "/"))
 
                 Using webClient As New System.Net.WebClient
-                    webClient.DownloadFile(VU, NU)
+                    webClient.DownloadFile(Quelle, Ziel)
 
-                    Bild.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(NU)))
+                    Bild.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(Ziel)))
                 End Using
             Else
                 MsgBox(Sp.Fe(10), MsgBoxStyle.Information, Text)
@@ -206,32 +206,32 @@ Public Class OnlineBibliothek
 
     Private Sub BrowserAnzeige()
         Try
-            Dim lVZ As Array = BsFu.UpdateDatenVerzeichnisLesen()
+            Dim Verzeichnisse As Array = BsFu.UpdateDatenVerzeichnisLesen()
             Dim j As Short
-            Dim M As String
-            Dim e As TreeNode
-            Dim f As TreeNode
+            Dim Ordner As String
+            Dim OrdnerKnoten As TreeNode
+            Dim DateiKnoten As TreeNode
             Dim Name As String
             L.Nodes.Clear()
 
-            lVZ = BsFu.UpdateDatenVerzeichnisLesen()
+            Verzeichnisse = BsFu.UpdateDatenVerzeichnisLesen()
             ' Entry 0 of both lists is never shown. Only names ending in upper-case ".WMF" become
             ' file nodes. The prefix is removed from the shown name only, while the tag keeps the
             ' full file name for the download.
-            For j = 1 To lVZ.Length - 1
-                M = lVZ(j).ToString
+            For j = 1 To Verzeichnisse.Length - 1
+                Ordner = Verzeichnisse(j).ToString
                 ' Folder keys end in "_0" and file keys in "_" plus the shown name.
-                e = L.Nodes.Add(M & "_0", M)
-                e.Tag = Definitionen.UrlDatenPfad1 & BsFu.URLEncode(CStr(lVZ(j))) & "/"
-                Dim aDateien As Array = BsFu.UpdateDatenDateienLesen(CStr(lVZ(j)))
+                OrdnerKnoten = L.Nodes.Add(Ordner & "_0", Ordner)
+                OrdnerKnoten.Tag = Definitionen.UrlDatenPfad1 & BsFu.URLEncode(CStr(Verzeichnisse(j))) & "/"
+                Dim aDateien As Array = BsFu.UpdateDatenDateienLesen(CStr(Verzeichnisse(j)))
 
                 Dim k As Short
                 For k = 1 To aDateien.Length - 1
                     If aDateien(k).ToString.EndsWith(".WMF") Then
                         Name = aDateien(k).ToString.Replace(".WMF", "").Replace("AskPbl_", "")
                         Name = Name.Replace("AskPbl_".ToUpper, "")
-                        f = e.Nodes.Add(M & "_" & Name, Name)
-                        f.Tag = Definitionen.UrlDatenPfad1 & BsFu.URLEncode(CStr(lVZ(j))) & "/" & aDateien(k).ToString
+                        DateiKnoten = OrdnerKnoten.Nodes.Add(Ordner & "_" & Name, Name)
+                        DateiKnoten.Tag = Definitionen.UrlDatenPfad1 & BsFu.URLEncode(CStr(Verzeichnisse(j))) & "/" & aDateien(k).ToString
                     End If
                 Next k
             Next j
@@ -279,7 +279,7 @@ Public Class OnlineBibliothek
             Dim Datei As String
             ' The mode is read once, so changing the radio buttons during the run has no effect on
             ' it.
-            Dim g As Short = CShort(Reg.Lesen(Key, "DC"))
+            Dim Modus As Short = CShort(Reg.Lesen(Key, "DC"))
 
             Refresh()
             Dim Erfolgreich As Boolean = True
@@ -301,7 +301,7 @@ Public Class OnlineBibliothek
                             ' Mode 1 sends the whole folder to the recycle bin if it holds at
                             ' least one file, then creates it again empty. Modes 2 to 4 keep the
                             ' folder and decide per file.
-                            If g = 1 Then
+                            If Modus = 1 Then
                                 If IO.Directory.Exists(DownloadVZ) Then
                                     If 0 <> My.Computer.FileSystem.GetFiles(DownloadVZ, FileIO.SearchOption.SearchTopLevelOnly, "*.*").Count Then
                                         My.Computer.FileSystem.DeleteDirectory(DownloadVZ, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
@@ -323,7 +323,7 @@ Public Class OnlineBibliothek
                                 If Not IstDateiname(CStr(aDateien(c2))) Then Continue For
                                 Kopieren = CStr(.Item(c1).Tag & BsFu.URLEncode(CStr(aDateien(c2))))
                                 Datei = CStr(VZPfad & .Item(c1).Text & "\" & aDateien(c2))
-                                Select Case g
+                                Select Case Modus
                                     Case 1  'VZ-STruktur
                                         Erfolgreich = Download(Kopieren, Datei)
                                     Case 2  'Immer mit Überschreiben

@@ -8,7 +8,7 @@ Friend Class ZoomWmf
 
     Public Const Key As String = "ZoomWMF"
 
-    Private Sub ZoomWmF_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
+    Private Sub ZoomWmf_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Reg.Vorgabe(Key, "L", 5)
         Reg.Vorgabe(Key, "T", 5)
         Reg.Vorgabe(Key, "W", 500)
@@ -29,7 +29,7 @@ Friend Class ZoomWmf
     End Sub
 
 
-    Private Sub ZoomWmF_HelpButton_Clicked(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.HelpButtonClicked
+    Private Sub ZoomWmf_HelpButtonClicked(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.HelpButtonClicked
         BsFu.HilfeDateiStart("zoomfenster.htm")
     End Sub
 
@@ -37,17 +37,17 @@ Friend Class ZoomWmf
 
         Dim h, t, l, b, w As Short
         Dim MinWH As Int16 = 100
-        Dim smp As Short = 80
+        Dim Schritt As Short = 80
 
         ' Each wheel step grows or shrinks both sides by 80 px and shifts the corner by 40 px, so
         ' the window scales about its centre. Example: 500x400 at (100,100) becomes 580x480 at
         ' (60,60). Values beyond the Short range throw OverflowException.
-        If e.Delta < 0 Then smp = -smp
+        If e.Delta < 0 Then Schritt = -Schritt
 
-        t = CShort(Me.Top - smp / 2)
-        l = CShort(Me.Left - smp / 2)
-        w = CShort(Me.Width + smp)
-        h = CShort(Me.Height + smp)
+        t = CShort(Me.Top - Schritt / 2)
+        l = CShort(Me.Left - Schritt / 2)
+        w = CShort(Me.Width + Schritt)
+        h = CShort(Me.Height + Schritt)
 
         ' The first true case wins. Any size under 100 or a negative top or left leaves the window
         ' unchanged.
@@ -77,15 +77,15 @@ Friend Class ZoomWmf
     Private Sub ZoomWmf_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
 
         If Not aktuall = True Then Exit Sub
-        Dim outMax, screen0Width, screen0Height, CorrBorderWith As Int32
+        Dim outMax, screen0Width, screen0Height, CorrBorderWidth As Int32
         Dim Screen0 As System.Windows.Forms.Screen = Nothing, Screen1 As System.Windows.Forms.Screen = Nothing
 
 
         Select Case Me.FormBorderStyle
             Case FormBorderStyle.FixedSingle
-                CorrBorderWith = 6 '* Bildpunkt <=>twips
+                CorrBorderWidth = 6 '* Bildpunkt <=>twips
             Case Else
-                CorrBorderWith = 0
+                CorrBorderWidth = 0
         End Select
 
 
@@ -130,22 +130,22 @@ Friend Class ZoomWmf
                 screen0Height = Screen1.WorkingArea.Height
             End If
             If myLeft < screen0Width + delta And myLeft > screen0Width - delta Then
-                Me.Left = CInt(screen0Width + CorrBorderWith)
+                Me.Left = CInt(screen0Width + CorrBorderWidth)
             End If
             If myRight > screen0Width + outMax - delta And myRight < screen0Width + outMax + delta Then
-                Me.Left = CInt(screen0Width + outMax - myWidth - CorrBorderWith)
+                Me.Left = CInt(screen0Width + outMax - myWidth - CorrBorderWidth)
             End If
         Else
-            If myLeft < delta And myLeft > 0 - delta Then Me.Left = CorrBorderWith
+            If myLeft < delta And myLeft > 0 - delta Then Me.Left = CorrBorderWidth
             If myRight > screen0Width - delta And myRight < screen0Width + delta Then
-                Me.Left = CInt((screen0Width - myWidth - CorrBorderWith))
+                Me.Left = CInt((screen0Width - myWidth - CorrBorderWidth))
             End If
         End If
-        If myTop < delta And myTop > 0 - delta Then Me.Top = CorrBorderWith
+        If myTop < delta And myTop > 0 - delta Then Me.Top = CorrBorderWidth
         ' An edge within 10 px of the working area snaps to it. Example: height 1040, window 400
         ' high, bottom at 1035 gives Top = 640.
         If myLower > screen0Height - delta And myLower < screen0Height + delta Then
-            Me.Top = CInt((screen0Height - myHeight - CorrBorderWith))
+            Me.Top = CInt((screen0Height - myHeight - CorrBorderWidth))
         End If
 
         aktuall = True

@@ -9,17 +9,17 @@ Public Class _start
         PB1.Visible = False
 
     End Sub
-    Private Sub Start_Shown(sender As System.Object, e As System.EventArgs) Handles Me.Shown
+    Private Sub _start_Shown(sender As System.Object, e As System.EventArgs) Handles Me.Shown
         BsFu.Init()
         Dim NeuPrüfen As Boolean = CBool(Reg.Lesen("Einstellungen", "BeimStartPrüfen"))
-        Dim ErsteIterationa As Boolean = True
+        Dim ErsteIteration As Boolean = True
 
-        Dim PfadZielOrdner As String
-        Dim PfadQuellOrdner As String
-        Dim PfadQuellDatei As String
-        Dim ResultPrüfm As String
-        Dim SplitQuelleinzeln As Array
-        Dim SplitQuellDateienVorlOrdn As Array
+        Dim PfadVorgaben As String
+        Dim PfadBlockOrdner As String
+        Dim PfadBlock As String
+        Dim ZielDatei As String
+        Dim DateiTeile As Array
+        Dim OrdnerTeile As Array
 
         '####################################################################
 
@@ -74,8 +74,8 @@ Public Class _start
 
             ' Verzeichnisse kontrollieren und ggf. erstellen 
 
-            PfadZielOrdner = Reg.Lesen("Pfad", "Vorgaben")
-            PfadQuellDatei = Reg.Lesen("Pfad", "Block")
+            PfadVorgaben = Reg.Lesen("Pfad", "Vorgaben")
+            PfadBlock = Reg.Lesen("Pfad", "Block")
 
             ' The copy loop blocks the UI thread, so the labels are painted now.
             Me.Refresh()
@@ -86,7 +86,7 @@ Public Class _start
                 ' This stays 0 (copy only missing files) when no target file exists yet, because
                 ' then no question is asked.
                 Dim Antwort As Int16
-                Dim PfadQuellOrdnerTemp As String
+                Dim PfadBlockOrdnerTemp As String
                 Dim i As Int16
                 Dim j As Int16
 
@@ -96,26 +96,26 @@ Public Class _start
                 Me.Height = 350
                 ' Only direct subfolders are read. Files lying directly in Vorgaben and deeper
                 ' subfolders are not copied.
-                Ordner = System.IO.Directory.GetDirectories(PfadZielOrdner, "*.*")
+                Ordner = System.IO.Directory.GetDirectories(PfadVorgaben, "*.*")
 
                 For i = 0 To CShort(Ordner.Length - 1) ' Unterordner lesen
 
                     PB1.Visible = True
                     PB1.Value = 0
-                    SplitQuellDateienVorlOrdn = Ordner(i).TrimEnd("\").Split("\"c, "/"c)
-                    PfadQuellOrdner = PfadQuellDatei
-                    PfadQuellOrdnerTemp = PfadQuellOrdner
+                    OrdnerTeile = Ordner(i).TrimEnd("\").Split("\"c, "/"c)
+                    PfadBlockOrdner = PfadBlock
+                    PfadBlockOrdnerTemp = PfadBlockOrdner
                     ' The Block path is joined without a separator, so it must end with "\". For
                     ' example "C:\Block\" & "Abc" gives "C:\Block\Abc".
-                    PfadQuellOrdner = PfadQuellOrdnerTemp & SplitQuellDateienVorlOrdn(SplitQuellDateienVorlOrdn.Length - 1)
+                    PfadBlockOrdner = PfadBlockOrdnerTemp & OrdnerTeile(OrdnerTeile.Length - 1)
 
                     ' InStrRev is 1-based, so its result used as a 0-based index skips the
                     ' backslash. "C:\Block\Abc" gives 9, and Substring(9) is "Abc".
-                    T3.Text = PfadQuellOrdner.Substring((InStrRev(PfadQuellOrdner, "\"))) & " - " & Sp.Info(14)
+                    T3.Text = PfadBlockOrdner.Substring((InStrRev(PfadBlockOrdner, "\"))) & " - " & Sp.Info(14)
                     T3.Refresh()
 
-                    If Not System.IO.Directory.Exists(PfadQuellOrdner) Then
-                        System.IO.Directory.CreateDirectory(PfadQuellOrdner)
+                    If Not System.IO.Directory.Exists(PfadBlockOrdner) Then
+                        System.IO.Directory.CreateDirectory(PfadBlockOrdner)
                     End If
                     Datei = System.IO.Directory.GetFiles(Ordner(i), "*.*") ' Dateien lesen
 
@@ -124,15 +124,15 @@ Public Class _start
                     For j = 0 To CShort(Datei.Length - 1) 'Dateien Kopieren
 
                         Anhalten(0.01)
-                        SplitQuelleinzeln = Datei(j).Split("\"c, "/"c)
+                        DateiTeile = Datei(j).Split("\"c, "/"c)
 
-                        ResultPrüfm = PfadQuellOrdner & "\" & SplitQuelleinzeln(SplitQuelleinzeln.Length - 1)
+                        ZielDatei = PfadBlockOrdner & "\" & DateiTeile(DateiTeile.Length - 1)
 
                         ' The question is asked only at the first target file that already exists.
                         ' The answer then applies to all remaining folders.
-                        If ErsteIterationa = True Then
-                            If System.IO.File.Exists(ResultPrüfm) Then
-                                Select Case MsgBox(Sp.Info(15) & vbNewLine & vbNewLine & Sp.Info(16) & vbNewLine & Sp.Info(17) & vbNewLine & Sp.Info(18) & vbNewLine & vbNewLine & "(" & PfadQuellDatei & ")", MsgBoxStyle.YesNoCancel + _
+                        If ErsteIteration = True Then
+                            If System.IO.File.Exists(ZielDatei) Then
+                                Select Case MsgBox(Sp.Info(15) & vbNewLine & vbNewLine & Sp.Info(16) & vbNewLine & Sp.Info(17) & vbNewLine & Sp.Info(18) & vbNewLine & vbNewLine & "(" & PfadBlock & ")", MsgBoxStyle.YesNoCancel + _
                                                                           MsgBoxStyle.Exclamation + MsgBoxStyle.MsgBoxSetForeground + MsgBoxStyle.SystemModal, Sp.BuS(0) & " - " & Sp.Info(14))
                                     Case MsgBoxResult.Yes
                                         Antwort = 1
@@ -142,7 +142,7 @@ Public Class _start
                                         Antwort = 2
                                 End Select
 
-                                ErsteIterationa = False
+                                ErsteIteration = False
                             End If
                         End If
 
@@ -152,17 +152,17 @@ Public Class _start
                             Select Case Antwort
                                 Case 1 'Ersetzen
 
-                                    If System.IO.File.Exists(ResultPrüfm) Then
+                                    If System.IO.File.Exists(ZielDatei) Then
                                         ' The old file goes to the recycle bin before the copy
                                         ' replaces it.
-                                        My.Computer.FileSystem.DeleteFile(ResultPrüfm, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
+                                        My.Computer.FileSystem.DeleteFile(ZielDatei, Microsoft.VisualBasic.FileIO.UIOption.OnlyErrorDialogs, Microsoft.VisualBasic.FileIO.RecycleOption.SendToRecycleBin, Microsoft.VisualBasic.FileIO.UICancelOption.ThrowException)
                                     End If
 
-                                    System.IO.File.Copy(Datei(j), ResultPrüfm, True)
+                                    System.IO.File.Copy(Datei(j), ZielDatei, True)
 
                                 Case 0 ' Ignorieren
-                                    If Not System.IO.File.Exists(ResultPrüfm) Then
-                                        System.IO.File.Copy(Datei(j), ResultPrüfm, False)
+                                    If Not System.IO.File.Exists(ZielDatei) Then
+                                        System.IO.File.Copy(Datei(j), ZielDatei, False)
                                     End If
 
                                 Case 2 ' Abbrechen
@@ -172,7 +172,7 @@ Public Class _start
                             End Select
                         Catch ex As Exception
                             ' A file that cannot be copied is reported, and copying goes on.
-                            FehlerMeldung(ResultPrüfm)
+                            FehlerMeldung(ZielDatei)
                         End Try
                     Next
                     PB1.Visible = False

@@ -15,9 +15,9 @@ Public Class eMailAnzeige
 
         ToolStrip.Cursor = Cursors.Hand
 
-        Dim L3 As String = "info@musterfirma.example"
+        Dim FirmenAdresse As String = "info@musterfirma.example"
         Dim Rand As Padding
-        Dim eMailAsk As Net.Mail.MailAddress = New MailAddress(L3)
+        Dim eMailAsk As Net.Mail.MailAddress = New MailAddress(FirmenAdresse)
         Dim Zn As String = "<br/>"
         Dim Abst As String = "                  "
 
@@ -73,7 +73,7 @@ Public Class eMailAnzeige
                     Abst & "D-00000 Musterstadt" & Zn & _
                     Abst & "Tel:   ++49 (0) 00 00 - 00 00 00" & Zn & _
                     Abst & "Fax:   ++49 (0) 00 00 - 00 00 01" & Zn & _
-                    Abst & L3 & Zn & _
+                    Abst & FirmenAdresse & Zn & _
                     Abst & "www.musterfirma.example" & Zn & Zn
 
         ' eMailText is built only here. The send handler mails exactly this string, so the mail
