@@ -5,7 +5,7 @@ Imports System.IO
 Class BsFu
 
     Public Shared Function StandardVerzeichnisListeErstellen(ByVal PfB As String)
-        StandardVerzeichnisListeErstellen = "ASK-Eldabex-Registrierung|" & PfB & "ASK-Eldabex-Registrierung\|4 Drehen-3D-Länge-Festkörper"
+        StandardVerzeichnisListeErstellen = RegVerzeichnis & "|" & PfB & RegVerzeichnis & "\|4 Drehen-3D-Länge-Festkörper"
     End Function
 
     Public Shared Sub Init()
@@ -21,8 +21,7 @@ Class BsFu
         Reg.Schreiben(PfadText, "Vorgaben", AppPfad & "Vorgaben\")
         DokumText = My.Computer.FileSystem.SpecialDirectories.MyDocuments & "\" & Produktnamen & "\"
         Reg.Schreiben(PfadText, "Block", DokumText & "Block\")
-        Dim Temp3 = My.Computer.FileSystem.SpecialDirectories.Temp & "\" & Produktnamen & "\"
-        Reg.Schreiben(PfadText, "Temp", Temp3)
+        Reg.Schreiben(PfadText, "Temp", My.Computer.FileSystem.SpecialDirectories.Temp & "\" & Produktnamen & "\")
 
         PfadText = "Einstellungen"
         Reg.Vorgabe(PfadText, "Layer0", True)
@@ -60,7 +59,7 @@ Class BsFu
         BCadVersion = Reg.Lesen(PfadText, "BcadVersion")
         Reg.Vorgabe(PfadText, "InsUnits", 4)
         Reg.Vorgabe(PfadText, "Scale", "1")
-        PfadText = "BuS"
+        PfadText = BuS.Key
         Dim BlockPfad As String = Reg.Lesen("Pfad", "Block")
         Reg.Vorgabe(PfadText, "L", 100)
         Reg.Vorgabe(PfadText, "T", 100)
@@ -133,15 +132,13 @@ Class BsFu
         End If
     End Function
     Public Shared Function OS64Bit() As String
-        Dim txt = "32 Bit"
-        OS64Bit = txt
+        OS64Bit = "32 Bit"
     End Function
     Public Shared Function UpdateDateiLesen() As String
         Dim Text As String = UrlDatenPfad2 & UrlDateiNamen
         Using client = New WebClient()
             Try
-                Dim content = client.DownloadString(Text)
-                Return content
+                Return client.DownloadString(Text)
             Catch ex As Exception
                 Return ""
             End Try

@@ -206,8 +206,7 @@ Partial Class BuS
     End Sub
 
     Private Sub mDIA_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mDIA_Hilfe.Click
-        Dim pfad As String = "bildliste.html"
-        BsFu.HilfeDateiStart(pfad)
+        BsFu.HilfeDateiStart("bildliste.html")
     End Sub
 
     Private Sub mDIA_TooltipsEin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
@@ -642,8 +641,7 @@ Partial Class BuS
     End Sub
 
     Private Sub mSVL_Hilfe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mSVL_Hilfe.Click
-        Dim pfad As String = "verzeichnissliste.html"
-        BsFu.HilfeDateiStart(pfad)
+        BsFu.HilfeDateiStart("verzeichnissliste.html")
     End Sub
 
     Private Sub mSVL_PfadZeigen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mSVL_PfadZeigen.Click

@@ -57,10 +57,10 @@ Partial Class BuS
                                 ' deleted. A file shorter than 11 bytes throws here, and the outer
                                 ' handler catches it.
                                 Dim DR As Byte() = System.IO.File.ReadAllBytes(askName)
-                                ' Conversion runs only when byte 10 is at most 17. Otherwise a
-                                ' message is shown, the form is shown again and the method
-                                ' returns.
-                                If DR(10) <= 17 Then
+                                ' Conversion runs only when byte 10 is at most AskBlockVersion.
+                                ' Otherwise a message is shown, the form is shown again and the
+                                ' method returns.
+                                If DR(10) <= AskBlockVersion Then
                                     ' Byte 9 selects the value for byte 5, and cases 2 and 3 give
                                     ' the same value. For any other value a message is shown, but
                                     ' conversion continues with byte 5 left as read.
@@ -147,9 +147,7 @@ Partial Class BuS
                                 atttemp = newElement.getAttributes
                                 If UBound(atttemp) >= 0 Then
 
-                                    Dim Anführungszeichen As String = """"
-                                    Dim Befehl = "_ddatte (entlast) "
-                                    CAD.CommandSend(Befehl, False)
+                                    CAD.CommandSend("_ddatte (entlast) ", False)
                                 End If
                             End If
                         End If
@@ -360,7 +358,6 @@ Partial Class BuS
             EndungenListe = New String() {".DWG", ".ASK", ".INFO", ".WMF"}
             BsPath = Reg.Lesen("Pfad", "App").Replace("\", "/")
 
-            Dim Anf_Zeichen As String = """"
             If Sicherheit.EinfügenAnlegen = False Then Exit Sub
             Try
                 If CAD.Start(True, True) = True Then

@@ -28,8 +28,6 @@ Partial Class BuS
 
             Reg.Schreiben(Key, "SVLhinzuPfad", SelectedPath & "\")
 
-            F_Liste = Nothing
-            SP_Array = Nothing
             F_Liste = SelectedPath.Split("\"c, "/"c)
             ' aktuall is False only while the row is added; afterwards it is True whatever it was
             ' before.
@@ -40,7 +38,7 @@ Partial Class BuS
             SVL.Rows(NewE).Cells("SVL_Bezeichnung").Value = F_Liste(F_Liste.Length - 1).ToString
             SVL.Rows(NewE).Cells("SVL_Pfad").Value = (SelectedPath & "\")
             Try
-                F_Liste = Directory.GetFiles(SelectedPath, "AskPbl_*.TXT")
+                F_Liste = Directory.GetFiles(SelectedPath, DateiKennung & "*.TXT")
                 If F_Liste.Length > 0 Then
                     SP_Array = F_Liste(0).ToString.Split("_")
                     ' The project number is the second-to-last "_" part of the file path, so
@@ -94,7 +92,6 @@ Partial Class BuS
                 ' Stored format: entries separated by "♪", fields by "|" in the order
                 ' name|path|number, e.g. "Bau|C:\Proj\Bau\|1234♪Neu|\\srv\Neu\|77".
                 Id_Array = Reg.Lesen(Key, "VerzeichnisListe").ToString.Split("♪")
-                Sp_Array = Nothing
                 ' An empty stored string splits into one empty element, which counts as no
                 ' entries.
                 If Id_Array(0) <> "" Then
@@ -188,7 +185,6 @@ Partial Class BuS
     ''' </summary>
     Private Function SNL_ListeAK() As Boolean
         Dim old_aktuall As Boolean = aktuall
-        Dim NewEnt As Int16
         Dim Id_Array As Array
         Dim Sp_Array As Array
         Try
@@ -200,18 +196,17 @@ Partial Class BuS
             If Pfad = "" Then
                 Dim pfadSt As String = SVL.Rows(SVL.SelectedRows(0).Index).Cells("SVL_Pfad").Value.ToString
                 If MsgBox(Sp.Fe(7) & vbCr & vbCr & "( " & Pfad & " )" & vbCr & vbCr & Sp.Ln(21) & vbCrLf & vbCrLf & vbTab & "(" & pfadSt & ")", MsgBoxStyle.MsgBoxSetForeground + MsgBoxStyle.SystemModal + MsgBoxStyle.Question + MsgBoxStyle.YesNo, Sp.BuS(0)) = MsgBoxResult.Yes Then
-                    Dim TeE As DataGridViewRow = SVL.SelectedRows(0)
-                    SVL.Rows.Remove(TeE)
+                    SVL.Rows.Remove(SVL.SelectedRows(0))
 
                     SVL.ClearSelection()
                 End If
 
             Else
                 If System.IO.Directory.Exists(Pfad) Then
-                    Id_Array = Directory.GetFiles(Pfad, "AskPbl_*.TXT")
+                    Id_Array = Directory.GetFiles(Pfad, DateiKennung & "*.TXT")
                     For i As Int16 = 0 To (Id_Array.Length - 1)
                         Sp_Array = Id_Array(i).ToString.Split("_")
-                        NewEnt = SNL.Rows.Add((Sp_Array(Sp_Array.Length - 2)))
+                        SNL.Rows.Add(Sp_Array(Sp_Array.Length - 2))
                     Next
                     If Reg.Lesen(Key, "SNL_Sort") = "Descending" Then
                         SNL.Sort(SNL.Columns("SNL_SP1"), System.ComponentModel.ListSortDirection.Descending)
@@ -236,7 +231,7 @@ Partial Class BuS
                         SNL.Rows(i).Selected = True
                         SNL.Rows(i).Cells("SNL_SP1").Selected = True
                         SNL_EingabeLesen()
-                        LG.Visible = CBool(SP3.Checked)
+                        LG.Visible = SP3.Checked
                         Exit For
                     End If
 
@@ -340,7 +335,6 @@ Partial Class BuS
     End Sub
 
     Private Sub TextLesen()
-        Const True_ As Boolean = True
         Dim old_aktuall As Boolean = aktuall
         Dim InfoDatei As String
         Dim ReadFileArray As Array
@@ -356,7 +350,7 @@ Partial Class BuS
                     InfoEditTeileText.Text = ""
                     TT.SetToolTip(InfoEditTeileText, Sp.Te(9))
 
-                Case True_
+                Case True
                     Dim InfoString As String = File.ReadAllText(InfoDatei)
                     ReadFileArray = InfoString.Split("|")
                     InfoEditTeileText.Text = ReadFileArray(0)
@@ -397,19 +391,13 @@ Partial Class BuS
         ' Unsaved note text is saved or dropped before the selection moves.
         TextSichern()
 
-        Dim AktPicBox As Control
-        Dim BgF As Color
-        Dim MCl As Color
         Dim Schritte As Integer
         Dim NeuesBild As PictureBox = Nothing
         Dim BildInhalt As Image = Nothing
-        AktPicBox = DiaSelectObj
-        BgF = Color.FromArgb(CInt(Reg.Lesen("Einstellungen", "HFB")))
-        MCl = Color.FromArgb(CInt(Reg.Lesen("Einstellungen", "HFF")))
 
-        Dim Zeile As Int16 = SLD.GetRow(AktPicBox)
-        Dim Spalte As Int16 = SLD.GetColumn(AktPicBox)
-        Dim AktSNL_Row_I16 As Int16 = SNL.SelectedCells(0).RowIndex
+        Dim Zeile As Int16 = SLD.GetRow(DiaSelectObj)
+        Dim Spalte As Int16 = SLD.GetColumn(DiaSelectObj)
+        Dim SeitenZeile As Int16 = SNL.SelectedCells(0).RowIndex
         Dim SpaltenZahl As Int16 = CShort(SP5.Value)
         Dim ZeilenZahl As Int16 = CShort(SP6.Value)
 

@@ -101,7 +101,7 @@ Partial Class BuS
                 Exit Do
             End If
         Loop
-        Dim SNText(6) As String, SeitenNameSchreiben() As String
+        Dim SNText(6) As String
         ' Underscores are the field delimiter in page file names, so they are trimmed off the
         ' generated name.
         SNText(0) = AktivDateiname.Trim("_"c)
@@ -111,11 +111,10 @@ Partial Class BuS
         SNText(4) = CStr(False)  ' Ja/Nein
         SNText(5) = CStr(4)
         SNText(6) = CStr(4)
-        SeitenNameSchreiben = SNText
-        SVL.Rows(SVL.SelectedRows(0).Index).Cells("SVL_SNgewählt").Value = SeitenNameSchreiben(0).ToString
-        SeitenDatei = ProjektPfad & DateiKennung & SeitenNameSchreiben(0) & "_.TXT"
+        SVL.Rows(SVL.SelectedRows(0).Index).Cells("SVL_SNgewählt").Value = SNText(0)
+        SeitenDatei = ProjektPfad & DateiKennung & SNText(0) & "_.TXT"
         If System.IO.File.Exists(SeitenDatei) Then System.IO.File.Delete(SeitenDatei)
-        System.IO.File.WriteAllLines(SeitenDatei, SeitenNameSchreiben)
+        System.IO.File.WriteAllLines(SeitenDatei, SNText)
         If SNL_ListeAK() Then DIA_ListeAk()
         aktuall = True
     End Sub
@@ -186,9 +185,7 @@ Partial Class BuS
     End Sub
 
     Private Sub mSNL_Hilfe_Click(sender As Object, e As EventArgs) Handles mSNL_Hilfe.Click
-        Dim HilfeAktpfad As String
-        HilfeAktpfad = "seitennamenliste.html"
-        HilfeDateiStart(HilfeAktpfad)
+        HilfeDateiStart("seitennamenliste.html")
     End Sub
 
     Private Sub SP_CheckedChanged(sender As Object, e As EventArgs) Handles _
@@ -364,14 +361,13 @@ Partial Class BuS
 
     Private Sub DiafarbeEinstellen()
         Dim DiaPictureBox As PictureBox = Nothing
-        Dim DiaZähler, SpalteNr, ZeileNr As Short, SeiteNrAusGitter As Short, FarbeFrei, FarbeBelegt As Color
+        Dim SpalteNr, ZeileNr As Short, SeiteNrAusGitter As Short, FarbeFrei, FarbeBelegt As Color
         Dim Spalte, Zeile As Short
         SeiteNrAusGitter = CShort(SNL.SelectedCells(0).RowIndex)
         FarbeBelegt = Color.FromArgb(Reg.Lesen("Einstellungen", "HFB"))
         FarbeFrei = Color.FromArgb(Reg.Lesen("Einstellungen", "HFF"))
         SpalteNr = CShort(SP5.Value)
         ZeileNr = CShort(SP6.Value)
-        DiaZähler = 0
         For Zeile = 0 To ZeileNr - 1
             For Spalte = 0 To SpalteNr - 1
                 ' Requires a PictureBox in every cell of SLD up to SP5 columns by SP6 rows. An
@@ -384,7 +380,6 @@ Partial Class BuS
                 Else
                     DiaPictureBox.BackColor = FarbeBelegt
                 End If
-                DiaZähler += 1
             Next
         Next
     End Sub
@@ -450,11 +445,9 @@ Partial Class BuS
     End Sub
 
     Private Sub InsUnits_SelectedIndexChanged(sender As Object, e As EventArgs) Handles InsUnits.SelectedIndexChanged
-        Dim StEnabled As Short
         If aktuall = False Then Exit Sub
-        ' StEnabled is never assigned and stays 0, so the scale controls are enabled only for the
-        ' first unit entry.
-        If StEnabled = InsUnits.SelectedIndex Then
+        ' The scale controls are enabled only for the first unit entry.
+        If InsUnits.SelectedIndex = 0 Then
             ScaleT.Enabled = True
             ScaleW.Enabled = True
         Else
@@ -465,11 +458,10 @@ Partial Class BuS
     End Sub
 
     Private Sub InsUnitsAK_Click(sender As Object, e As EventArgs) Handles InsUnitsAK.Click
-        Dim InsUn As String, Result As Short
-        Result = ObjektSuchen()
+        Dim InsUn As String
         ' A result of 2 from ObjektSuchen is the only case that queries the CAD application. Any
         ' other value shows the not-connected message.
-        If Result = 2 Then
+        If ObjektSuchen() = 2 Then
             Dim Insert As Object, eInsertUnit As String
             Insert = ParameterGet("INSUNITS")
             ' The INSUNITS value is used as an index, so the entries of InsUnits must stay in the
@@ -503,9 +495,7 @@ Partial Class BuS
     End Sub
 
     Private Sub CAD_Menü_Click(sender As Object, e As EventArgs) Handles CAD_Menü.Click
-        Dim Abfrage As Short
-        Abfrage = ObjektSuchen()
-        If Abfrage = 2 Then
+        If ObjektSuchen() = 2 Then
             MenüErstellen()
         Else
             MsgBox(Sp.BuS(15), vbSystemModal + vbMsgBoxSetForeground + MsgBoxStyle.Information, Sp.BuS(0))

@@ -413,12 +413,6 @@ Partial Friend Class BuS
         Dim Spalte, Zeile As Short
 
 
-        Dim nr As Short
-        Try
-            nr = CType(SNL.SelectedCells(0).RowIndex, Int16)
-        Catch ex As Exception
-            nr = 0
-        End Try
 
 
         Dim SpaltenZahl As Short = Convert.ToInt16(SP5.Value)

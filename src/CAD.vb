@@ -159,8 +159,7 @@ Class CAD
     Public Shared Function addExtruded(ByRef regionObj As Object, ByRef Höhe As Double, ByRef VerWinkel As Double) As Object
         Try
             addExtruded = Nothing
-            Dim Winkel = VerWinkel
-            addExtruded = Bereich.AddExtrudedSolid(regionObj, Höhe, Winkel)
+            addExtruded = Bereich.AddExtrudedSolid(regionObj, Höhe, VerWinkel)
             ' The source region is deleted only after the solid was made. If extrusion fails, the
             ' region is kept.
             regionObj.delete()
@@ -184,13 +183,11 @@ Class CAD
     End Function
     Public Shared Function Subtraction3D(ByRef obj1, ByRef obj2)
         Try
-            Dim Rückgabe = Nothing
             Dim Objekt1 As BricscadDb.Acad3DSolid = CType(obj1, BricscadDb.Acad3DSolid), Objekt2 As BricscadDb.Acad3DSolid = CType(obj2, BricscadDb.Acad3DSolid)
             ' Objekt1 is changed in place and returned; obj2 is the solid subtracted from it.
             Objekt1.Boolean(BricscadDb.AcBooleanType.acSubtraction, Objekt2)
-            Rückgabe = Objekt1
-            Rückgabe.Update()
-            Subtraction3D = Rückgabe
+            Objekt1.Update()
+            Subtraction3D = Objekt1
         Catch ex As Exception
             Subtraction3D = Nothing
             FehlerMeldung("CAD_Subtraction3D")
@@ -207,7 +204,6 @@ Class CAD
         BCadObj.ActiveDocument.Regen(BricscadDb.AcRegenType.acActiveViewport)
     End Sub
     Public Shared Sub Prompt(ByRef msg As String, ByVal Wie As Int16)
-        msg = msg
         ' Wie 0 adds a leading line break, 1 adds one on both sides, 2 adds a trailing one, and 3
         ' or any other value leaves the text unchanged. msg is ByRef, so the caller's variable
         ' receives the changed text.
@@ -307,12 +303,10 @@ Class CAD
 
 #Region "Paremeter set Get"
     Public Shared Function ParameterSet(ByVal VariableNamen As String, ByVal Wert As Object) As Boolean
-        Dim Obj = Nothing
         Try
-            Obj = BCadObj
             ' A failure shows a message box and returns False instead of throwing, so callers
             ' carry on.
-            Obj.ActiveDocument.SetVariable(VariableNamen, Wert)
+            BCadObj.ActiveDocument.SetVariable(VariableNamen, Wert)
             Return True
         Catch ex As Exception
             MsgBox("Fehler beim Schreiben der Variabel: " + VariableNamen)
@@ -320,10 +314,9 @@ Class CAD
         End Try
     End Function
     Public Shared Function ParameterGet(ByVal VariableNamen As String)
-        Dim Obj = Nothing, Result = Nothing
+        Dim Result = Nothing
         Try
-            Obj = BCadObj
-            Result = Obj.ActiveDocument.getVariable(VariableNamen)
+            Result = BCadObj.ActiveDocument.getVariable(VariableNamen)
         Catch ex As Exception
             MsgBox("Fehler beim Lesen der Variabel: " + VariableNamen)
             Result = Nothing
@@ -419,7 +412,7 @@ Class CAD
             Dim XDataType(5) As Integer, Wert(5) As Object
             ' The 1001 group with the application name comes first. The 1000 entries are strings
             ' and the 1040 entries are reals, in the same order in both arrays.
-            XDataType(0) = 1001 : Wert(0) = "ASK_PM_TEILE_NR"
+            XDataType(0) = 1001 : Wert(0) = AppName2
             XDataType(1) = 1000 : Wert(1) = TeileNr
             XDataType(2) = 1000 : Wert(2) = Maß
             XDataType(3) = 1040 : Wert(3) = Länge

@@ -24,7 +24,6 @@ Public Class Informationen
         Dim Spalte As Integer
         Dim ScreenY As Integer
         Dim ScreenX As Integer
-        Dim Screenanzahl As Integer = 0
         Dim ScreenN As Integer
         Dim Screen As Screen
         Dim AllScreens = Screen.AllScreens
@@ -32,7 +31,7 @@ Public Class Informationen
         Dim Zeile As Integer
         Dim Informationsfelder As Array
 
-        For ScreenN = Screenanzahl To AllScreens.length - 1
+        For ScreenN = 0 To AllScreens.length - 1
             Screen = AllScreens(ScreenN)
             If Screen.Primary Then
                 ScreenY = Screen.WorkingArea.Height

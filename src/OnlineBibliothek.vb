@@ -84,8 +84,7 @@ Public Class OnlineBibliothek
         End If
     End Sub
     Private Sub OnlineBibliothek_HelpButtonClicked(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.HelpButtonClicked
-        Dim HF As String = "online_bibliothek.html"
-        BsFu.HilfeDateiStart(HF)
+        BsFu.HilfeDateiStart("online_bibliothek.html")
     End Sub
     Private Sub OnlineBibliothek_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         Reg.Schreiben(Key, "W", Width)
@@ -141,7 +140,7 @@ Public Class OnlineBibliothek
         If e.Node.Level = 0 Then
             Dim TN As TreeNodeCollection = L.Nodes(e.Node.Index).Nodes
             Dim j As Short
-            For j = 0 To TN.Count - 1 Step CShort(1)
+            For j = 0 To TN.Count - 1
                 TN(j).Checked = aktuallCheck
             Next
         Else
@@ -197,8 +196,7 @@ Public Class OnlineBibliothek
         End Select
     End Sub
     Private Sub mnuTsHilf_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuTsHilf.Click
-        Dim HF As String = "online_bibliothek.html"
-        BsFu.HilfeDateiStart(HF)
+        BsFu.HilfeDateiStart("online_bibliothek.html")
     End Sub
     Private Sub mnuTsAus_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuTsAus.Click
         Close()
@@ -228,8 +226,8 @@ Public Class OnlineBibliothek
                 Dim k As Short
                 For k = 1 To aDateien.Length - 1
                     If aDateien(k).ToString.EndsWith(".WMF") Then
-                        Name = aDateien(k).ToString.Replace(".WMF", "").Replace("AskPbl_", "")
-                        Name = Name.Replace("AskPbl_".ToUpper, "")
+                        Name = aDateien(k).ToString.Replace(".WMF", "").Replace(BuS.DateiKennung, "")
+                        Name = Name.Replace(BuS.DateiKennung.ToUpper, "")
                         DateiKnoten = OrdnerKnoten.Nodes.Add(Ordner & "_" & Name, Name)
                         DateiKnoten.Tag = Definitionen.UrlDatenPfad1 & BsFu.URLEncode(CStr(Verzeichnisse(j))) & "/" & aDateien(k).ToString
                     End If
@@ -249,10 +247,10 @@ Public Class OnlineBibliothek
             aktuall = False
             Dim j As Short
             Dim k As Short
-            For j = 0 To .Count - 1 Step CShort(1)
+            For j = 0 To .Count - 1
                 .Item(j).Checked = ListePosWählen
                 With .Item(j).Nodes
-                    For k = 0 To .Count - 1 Step CShort(1)
+                    For k = 0 To .Count - 1
                         .Item(k).Checked = ListePosWählen
                     Next
                 End With
@@ -287,7 +285,7 @@ Public Class OnlineBibliothek
             Try
                 ' Any failure ends the whole run. The failed folder keeps its check mark, because
                 ' it is only unchecked after it succeeded, so a new run retries it.
-                For c1 = 0 To .Count - 1 Step CShort(1)
+                For c1 = 0 To .Count - 1
                     If .Item(c1).Checked Then
                         If BsFu.InternetOk Then
                             If Not IstDateiname(.Item(c1).Text) Then
@@ -406,7 +404,7 @@ Public Class OnlineBibliothek
             Else
                 BsFu.Anhalten(5)
             End If
-            k += CShort(1)
+            k += 1
         Loop
 
         If k = 10 Then

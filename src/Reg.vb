@@ -7,9 +7,7 @@ Class Reg
     ''' Returns Nothing when the key or value does not exist; errors are not caught here.
     ''' </summary>
     Public Shared Function Lesen(ByVal keyName As String, ByVal valueName As String) As Object
-        Dim Reg As Object = Nothing
-        Reg = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\ASK_BuS-Manager\18\" & keyName, valueName, Nothing)
-        Return Reg
+        Return My.Computer.Registry.GetValue(AppKeyLOCAL & AppSubKey & keyName, valueName, Nothing)
     End Function
 
     ''' <summary>
@@ -17,7 +15,7 @@ Class Reg
     ''' </summary>
     Public Shared Function Schreiben(ByVal keyName As String, ByVal valueName As String, ByVal value As Object) As Boolean
         Try
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\ASK_BuS-Manager\18\" & keyName, valueName, value)
+            My.Computer.Registry.SetValue(AppKeyLOCAL & AppSubKey & keyName, valueName, value)
             Return True
         Catch ex As Exception
             Return False
@@ -30,9 +28,8 @@ Class Reg
     ''' </summary>
     Public Shared Function Vorgabe(ByVal keyName As String, ByVal valueName As String, ByVal value As Object) As Boolean
         Try
-            Dim Rückgabe As Object = Lesen(keyName, valueName)
-            If Rückgabe Is Nothing Then
-                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\Software\ASK_BuS-Manager\18\" & keyName, valueName, value)
+            If Lesen(keyName, valueName) Is Nothing Then
+                My.Computer.Registry.SetValue(AppKeyLOCAL & AppSubKey & keyName, valueName, value)
             End If
             Return True
         Catch ex As Exception
@@ -41,28 +38,23 @@ Class Reg
     End Function
 
     Public Shared Function alleLöschen() As Object
-        Dim Reg As Object = Nothing
         ' Removes every value and subkey of this version; the PowerMenu and ELDABEX keys stay.
         ' Throws when the key does not exist.
-        My.Computer.Registry.CurrentUser.DeleteSubKeyTree("Software\ASK_BuS-Manager\18\")
-        Return Reg
+        My.Computer.Registry.CurrentUser.DeleteSubKeyTree(AppSubKey)
+        Return Nothing
     End Function
 
     Public Shared Function PmLesen(ByVal keyName As String, ByVal valueName As String) As Object
-        Dim Reg As Object = Nothing
-        Reg = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\ASK_PowerMenu\18\" & keyName, valueName, Nothing)
-        Return Reg
+        Return My.Computer.Registry.GetValue(AppKeyLOCAL & AppSubKeyPM & keyName, valueName, Nothing)
     End Function
 
     Public Shared Function AskLesen(ByVal keyName As String, ByVal valueName As String) As Object
-        Dim Reg As Object = Nothing
-        Reg = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\ASK_ELDABEX\" & keyName, valueName, Nothing)
-        Return Reg
+        Return My.Computer.Registry.GetValue(AppKeyRegName & keyName, valueName, Nothing)
     End Function
 
     Public Shared Function AskSchreiben(ByVal keyName As String, ByVal valueName As String, ByVal value As Object) As Boolean
         Try
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ASK_ELDABEX\" & keyName, valueName, value)
+            My.Computer.Registry.SetValue(AppKeyRegName & keyName, valueName, value)
             Return True
         Catch ex As Exception
             Return False
@@ -71,9 +63,8 @@ Class Reg
 
     Public Shared Function AskVorgabe(ByVal keyName As String, ByVal valueName As String, ByVal value As Object) As Boolean
         Try
-            Dim Rückgabe As Object = AskLesen(keyName, valueName)
-            If Rückgabe Is Nothing Then
-                My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\ASK_ELDABEX\" & keyName, valueName, value)
+            If AskLesen(keyName, valueName) Is Nothing Then
+                My.Computer.Registry.SetValue(AppKeyRegName & keyName, valueName, value)
             End If
             Return True
         Catch ex As Exception

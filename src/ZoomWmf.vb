@@ -111,11 +111,11 @@ Friend Class ZoomWmf
 
         myWidth = Me.Width
         myHeight = Me.Height
-        myLeft = CInt(Me.Left)
-        myRight = CInt(myLeft + myWidth)
+        myLeft = Me.Left
+        myRight = myLeft + myWidth
 
-        myTop = CInt(Me.Top)
-        myLower = CInt(myTop + myHeight)
+        myTop = Me.Top
+        myLower = myTop + myHeight
 
         screen0Width = Screen0.WorkingArea.Width
         screen0Height = Screen0.WorkingArea.Height
@@ -130,22 +130,22 @@ Friend Class ZoomWmf
                 screen0Height = Screen1.WorkingArea.Height
             End If
             If myLeft < screen0Width + delta And myLeft > screen0Width - delta Then
-                Me.Left = CInt(screen0Width + CorrBorderWidth)
+                Me.Left = screen0Width + CorrBorderWidth
             End If
             If myRight > screen0Width + outMax - delta And myRight < screen0Width + outMax + delta Then
-                Me.Left = CInt(screen0Width + outMax - myWidth - CorrBorderWidth)
+                Me.Left = screen0Width + outMax - myWidth - CorrBorderWidth
             End If
         Else
             If myLeft < delta And myLeft > 0 - delta Then Me.Left = CorrBorderWidth
             If myRight > screen0Width - delta And myRight < screen0Width + delta Then
-                Me.Left = CInt((screen0Width - myWidth - CorrBorderWidth))
+                Me.Left = screen0Width - myWidth - CorrBorderWidth
             End If
         End If
         If myTop < delta And myTop > 0 - delta Then Me.Top = CorrBorderWidth
         ' An edge within 10 px of the working area snaps to it. Example: height 1040, window 400
         ' high, bottom at 1035 gives Top = 640.
         If myLower > screen0Height - delta And myLower < screen0Height + delta Then
-            Me.Top = CInt((screen0Height - myHeight - CorrBorderWidth))
+            Me.Top = screen0Height - myHeight - CorrBorderWidth
         End If
 
         aktuall = True

@@ -86,7 +86,6 @@ Public Class _start
                 ' This stays 0 (copy only missing files) when no target file exists yet, because
                 ' then no question is asked.
                 Dim Antwort As Int16
-                Dim PfadBlockOrdnerTemp As String
                 Dim i As Int16
                 Dim j As Int16
 
@@ -103,11 +102,9 @@ Public Class _start
                     PB1.Visible = True
                     PB1.Value = 0
                     OrdnerTeile = Ordner(i).TrimEnd("\").Split("\"c, "/"c)
-                    PfadBlockOrdner = PfadBlock
-                    PfadBlockOrdnerTemp = PfadBlockOrdner
                     ' The Block path is joined without a separator, so it must end with "\". For
                     ' example "C:\Block\" & "Abc" gives "C:\Block\Abc".
-                    PfadBlockOrdner = PfadBlockOrdnerTemp & OrdnerTeile(OrdnerTeile.Length - 1)
+                    PfadBlockOrdner = PfadBlock & OrdnerTeile(OrdnerTeile.Length - 1)
 
                     ' InStrRev is 1-based, so its result used as a 0-based index skips the
                     ' backslash. "C:\Block\Abc" gives 9, and Substring(9) is "Abc".
@@ -194,8 +191,8 @@ Public Class _start
                     Me.Close()
                 Case 0
                     Anhalten(1)
-                    Reg.Schreiben("BuS", "TsErw", True)
-                    Reg.Schreiben("BuS", "OpWahl", 4)
+                    Reg.Schreiben(BuS.Key, "TsErw", True)
+                    Reg.Schreiben(BuS.Key, "OpWahl", 4)
                     EinAusBlenden(False, 0.001)
                     BuS.Show()
                     ' 300000 ms is 5 minutes; the 600000 below is 10 minutes.
@@ -206,8 +203,8 @@ Public Class _start
                 Case 1, 11
 
                     Anhalten(1)
-                    Reg.Schreiben("BuS", "TsErw", True)
-                    Reg.Schreiben("BuS", "OpWahl", 4)
+                    Reg.Schreiben(BuS.Key, "TsErw", True)
+                    Reg.Schreiben(BuS.Key, "OpWahl", 4)
                     EinAusBlenden(False, 0.01)
 
                     BuS.Show()
@@ -235,7 +232,6 @@ Public Class _start
 
 
     Public Sub EinAusBlenden(einblenden As Boolean, Zeit As Single)
-        Dim einblenden2 As Boolean = True
         Dim i As Single
         Dim j As Single
 
@@ -251,7 +247,7 @@ Public Class _start
                 Anhalten(Zeit)
 
             Next
-        ElseIf einblenden = einblenden2 Then
+        Else
             For i = 0 To 1 Step 0.01
 
 

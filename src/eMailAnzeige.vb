@@ -17,11 +17,10 @@ Public Class eMailAnzeige
 
         Dim FirmenAdresse As String = "info@musterfirma.example"
         Dim Rand As Padding
-        Dim eMailAsk As Net.Mail.MailAddress = New MailAddress(FirmenAdresse)
         Dim Zn As String = "<br/>"
         Dim Abst As String = "                  "
 
-        Art = CStr(Reg.Lesen("BuS", "Anzeige"))
+        Art = CStr(Reg.Lesen(BuS.Key, "Anzeige"))
 
         eMailsenden.ToolTipText = Sp.Regist(24)
         eMaiDrucken.ToolTipText = Sp.Regist(25)
@@ -135,7 +134,6 @@ Public Class eMailAnzeige
 
         Try
 
-            Dim VonDomain As String = ".de"
             Dim Betreff As String = ""
             Select Case Art
                 Case "ANG"
@@ -146,7 +144,7 @@ Public Class eMailAnzeige
                     Betreff = Sp.Regist(45)
             End Select
             Dim eMailAdresse As String = "PROG_REG@musterfirma.example"
-            Dim smtpMailserver As String = "smtp.strato" & VonDomain
+            Dim smtpMailserver As String = "smtp.strato.de"
             ' The account's password is a setting of the program's configuration file.
             Dim Kennwort As String = Configuration.ConfigurationManager.AppSettings("SmtpKennwort")
 
