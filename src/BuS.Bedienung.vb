@@ -8,9 +8,6 @@ Imports System.Threading
 Partial Class BuS
     Inherits System.Windows.Forms.Form
 
-    ' globale Variablen deklarieren
-
-
 #Region "Diaschau"
 
     Private Sub PB_MouseMove(ByVal sender As Object, _
@@ -175,11 +172,6 @@ Partial Class BuS
     End Sub
 
 
-    ' ------------------------------------------------------------------------------------------
-    ' Diaprogrammteil vervollständigen 
-    ' ------------------------------------------------------------------------------------------
-
-  
     Private Sub mDIA_Einfügen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mDIA_Einfügen.Click
         DiaEinfügen(DiaSelectObj)
     End Sub

@@ -10,7 +10,7 @@ Partial Class BuS
     Public Sub SVL_Hinzu(ByVal SelectedPath As String)
         Dim NeuEintrag As Boolean = False
         Dim F_Liste As Array
-        Dim SP_Array As Array
+        Dim SP_Array As Array = Nothing
         For i As Int16 = 0 To (SVL.Rows.Count - 1)
             ' Stored paths end with "\", so the new path is compared with one added.
             If SelectedPath & "\" = SVL.Rows(i).Cells("SVL_Pfad").Value.ToString Then

@@ -7,7 +7,7 @@ Partial Class BuS
 
 #Region "Formelauswahl"
     Private Sub SNL_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles SNL.CellEndEdit
-        Dim SeitenInd, DateiNr As Short, SeitenInh As Array
+        Dim DateiNr As Short, SeitenInh As Array
         Dim SeitenPfad, SeitenNeu, SeitenTemp, SeitenAltUmbenennen As String
         ' aktuall is False while the form changes grids and controls itself. The change handlers
         ' below skip their registry and file writes while it is off.

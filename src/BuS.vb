@@ -25,43 +25,18 @@ Partial Friend Class BuS
     Friend WithEvents mnuTsOptionen As System.Windows.Forms.ToolStripButton
     Friend WithEvents mnuTsInfo As System.Windows.Forms.ToolStripButton
 
-    ''' <summary>
-    ''' Key holds the class name as a literal, so renaming the class does not change it.
-    ''' </summary>
     Public Const Key As String = "BuS"
-    ''' <summary>
-    ''' Public members of a Friend class are still reachable only from within this assembly. aktuall
-    ''' starts as False.
-    ''' </summary>
     Public aktuall As Boolean
 #Region "Definitionen"
-    ''' <summary>
-    ''' Both PictureBox references are Nothing until assigned, so check for Nothing before reading
-    ''' them.
-    ''' </summary>
     Public DiaSelectObj As PictureBox
     Public DiaMoveObj As PictureBox
-    ''' <summary>
-    ''' One As clause covers both names, so both are String and start as Nothing, not as an empty
-    ''' string.
-    ''' </summary>
     Private SeitennamenVor, SeitennamenNach As String
-    ''' <summary>
-    ''' These flags start as False.
-    ''' </summary>
     Private TextGeändert As Boolean
     Private BilderVerschieben As Boolean
     Private DoppelKickOK As Boolean
 #End Region
-    ''' <summary>
-    ''' As a Const, its value is compiled into every place that uses it rather than read at run
-    ''' time.
-    ''' </summary>
     Public Const DateiKennung As String = "AskPbl_"
     Public UpdateBeenden As Boolean
-    ''' <summary>
-    ''' Until assigned, this holds FormWindowState.Normal, the enum's zero value.
-    ''' </summary>
     Public FensterVorBib As FormWindowState
 
 End Class

@@ -35,7 +35,7 @@ Friend Class ZoomWmf
 
     Private Sub ZoomWmf_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseWheel
 
-        Dim h, t, l, b, w As Short
+        Dim h, t, l, w As Short
         Dim MinWH As Int16 = 100
         Dim Schritt As Short = 80
 
@@ -92,10 +92,10 @@ Friend Class ZoomWmf
         ' Setting Left or Top below raises Move again, and this flag stops that nested call.
         aktuall = False
 
-        Screen0 = PrimaryScreen.AllScreens(0)
+        Screen0 = AllScreens(0)
         Try
             ' With one monitor, AllScreens(1) throws and Screen1 stays Nothing.
-            Screen1 = PrimaryScreen.AllScreens(1)
+            Screen1 = AllScreens(1)
         Catch ex As Exception
             Screen1 = Nothing
         End Try
