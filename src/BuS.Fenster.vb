@@ -57,10 +57,10 @@ Partial Friend Class BuS
         For i As Short = 0 To BcadSchlüsselNamen.Length - 1
             ' Only the part before the first "|" is listed. The entry whose position equals
             ' BCadVersion becomes the shown text.
-            Dim tmp() As String = BcadSchlüsselNamen(i).Split("|"c)
-            CAD_VL2.Items.Add(tmp(0))
+            Dim Teile() As String = BcadSchlüsselNamen(i).Split("|"c)
+            CAD_VL2.Items.Add(Teile(0))
             If BCadVersion = i Then
-                CAD_VL2.Text = tmp(0)
+                CAD_VL2.Text = Teile(0)
             End If
         Next
         CAD_Layer0Ein.Checked = Reg.Lesen("Einstellungen", "Layer0")

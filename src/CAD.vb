@@ -12,12 +12,12 @@ Class CAD
     ''' </summary>
     Public Shared Function Start(ByVal InVordergund As Boolean, ByVal PrüfenZeichnungVorhanden As Boolean) As Boolean
         Dim Rückgabe As Boolean = False
-        Dim Pfad As String, Schlüssels As Array
+        Dim Pfad As String, Schlüssel As Array
         Try
             'Variablen anlegen
             Pfad = Lesen("Pfad", "App")
             'Schlüsse laden
-            Schlüssels = BcadSchlüsselNamen(BCadVersion).Split("|")
+            Schlüssel = BcadSchlüsselNamen(BCadVersion).Split("|")
 
             ' Start never launches the program. A result of 0 only shows a message, and launching
             ' is left to Starten.
@@ -26,7 +26,7 @@ Class CAD
                     MsgBox(Sp.BuS(15), MsgBoxStyle.Information, Sp.BuS(0))
                     Return False
                 Case 0    'BKS war nicht verfügbar
-                    MsgBox(Sp.CAD(6).Replace("****", Schlüssels(0).ToString()), MsgBoxStyle.SystemModal + MsgBoxStyle.Information + &H20000, Fe(2))
+                    MsgBox(Sp.CAD(6).Replace("****", Schlüssel(0).ToString()), MsgBoxStyle.SystemModal + MsgBoxStyle.Information + &H20000, Fe(2))
                     Return False
                 Case 1    'BKS gestartet, Kein Dokument geöffnet
                     ' With no drawing open, Start succeeds only when the caller did not ask for a
@@ -52,14 +52,14 @@ Class CAD
     ''' without a drawing and 2 when a drawing is open.
     ''' </summary>
     Public Shared Function ObjektSuchen() As Int16
-        Dim Schlüssels As Array = Nothing
+        Dim Schlüssel As Array = Nothing
         Try
             ObjektSuchen = 0
-            Schlüssels = BcadSchlüsselNamen(BCadVersion).Split("|")
+            Schlüssel = BcadSchlüsselNamen(BCadVersion).Split("|")
             ' GetObject with an empty path only attaches to a running instance and throws if none
             ' runs, which leaves the result at 0. Index 1 of the split key string is used as the
             ' ProgID; Start uses index 0 as the display name.
-            BCadObj = GetObject(, Schlüssels(1)) 'Aktive Instanz suchen
+            BCadObj = GetObject(, Schlüssel(1)) 'Aktive Instanz suchen
             ObjektSuchen = 1
             If BCadObj.Documents.Count > 0 Then ObjektSuchen = 2
         Catch ex As Exception
@@ -70,11 +70,11 @@ Class CAD
         If VersionsNr = 0 Then ObjektSuchen = -1
     End Function
     Public Shared Function Starten() As Boolean  'BCad starten
-        Dim Schlüssels As Array = Nothing
+        Dim Schlüssel As Array = Nothing
         Try
-            Schlüssels = BcadSchlüsselNamen(BCadVersion).Split("|")
+            Schlüssel = BcadSchlüsselNamen(BCadVersion).Split("|")
             ' The new instance is made visible only after the user closes the message box.
-            BCadObj = CreateObject(Schlüssels(1)) 'Neue Instanz starten
+            BCadObj = CreateObject(Schlüssel(1)) 'Neue Instanz starten
             MsgBox(Sp.CAD(7), MsgBoxStyle.Information + MsgBoxStyle.SystemModal + MsgBoxStyle.MsgBoxSetForeground, Sp.BuS(0))
             BCadObj.Visible = True
             Return True

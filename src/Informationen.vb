@@ -21,14 +21,14 @@ Public Class Informationen
 
     Private Sub WebBrowser_DocumentCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs) Handles WebBrowser.DocumentCompleted
 
-        Dim Spalte As Integer
+        Dim InfoAnfang As Integer
         Dim ScreenY As Integer
         Dim ScreenX As Integer
         Dim ScreenN As Integer
         Dim Screen As Screen
         Dim AllScreens = Screen.AllScreens
         Dim Dokument As String
-        Dim Zeile As Integer
+        Dim InfoEnde As Integer
         Dim Informationsfelder As Array
 
         For ScreenN = 0 To AllScreens.length - 1
@@ -41,10 +41,10 @@ Public Class Informationen
 
         Dokument = WebBrowser.DocumentText.ToUpper
 
-        Spalte = InStr(Dokument, "<INFO")
-        Zeile = InStr(Dokument.Substring(Spalte), ">")
+        InfoAnfang = InStr(Dokument, "<INFO")
+        InfoEnde = InStr(Dokument.Substring(InfoAnfang), ">")
 
-        Dokument = Dokument.Substring(Spalte + 5, Zeile - 6)
+        Dokument = Dokument.Substring(InfoAnfang + 5, InfoEnde - 6)
 
         Informationsfelder = Dokument.Split(" ")
 
@@ -66,14 +66,12 @@ Public Class Informationen
     ' Beenden Formular
     Private Sub beenden_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles beenden.Click
 
-        Dim Spalte As Short
-        Dim Bottom As Short
-        Dim AnzahlZ As Short
+        Dim Oben As Short
+        Dim Unten As Short
 
-        Bottom = Me.Tag + Me.Height
-        AnzahlZ = Me.Top
-        For Spalte = AnzahlZ To Bottom Step 2
-            Me.Top = Spalte
+        Unten = Me.Tag + Me.Height
+        For Oben = Me.Top To Unten Step 2
+            Me.Top = Oben
             BsFu.Anhalten(0.01)
         Next
         Me.Close()
